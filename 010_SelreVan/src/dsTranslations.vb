@@ -1,0 +1,2 @@
+Partial Class dsTranslations
+End Class
