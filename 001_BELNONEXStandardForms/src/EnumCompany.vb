@@ -5,5 +5,7 @@ Public Enum EnumCompany As Byte
 
     BELNONEX
     ICT
+    De_Jaeger_Automation = BELNONEX
+    ICT_Systems = ICT
 
 End Enum

@@ -44,6 +44,7 @@ Public Class frmScreensaver
 
         ' Reset the screen saver termination flag.
         bKillScreenSaver = False
+        bIsActive = True
 
         ' Hide the mouse cursor.
         Cursor.Hide()
@@ -85,8 +86,9 @@ Public Class frmScreensaver
             ' save previous coords
             ptPrevious = base
 
-            ' Wait a little while
+            ' Wait a little while; the events let a key, click or mouse move end the loop.
             wait(3)
+            Application.DoEvents()
 
             ' add the incrementers
             base.X = base.X + intDeltaX
@@ -171,6 +173,7 @@ Public Class frmScreensaver
         Loop
 
         ' close this screen out
+        bIsActive = False
         Call Me.Close()
 
     End Sub
@@ -189,6 +192,17 @@ Public Class frmScreensaver
     ''' <summary>
     ''' Only sets the flag; the Load loop closes the form when it next checks it.
     ''' </summary>
+    ''' <summary>
+    ''' The first move only records the mouse position; a move away from it ends the screen saver.
+    ''' </summary>
+    Private Sub picShowImage_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+        If pntMouseLocation.IsEmpty Then
+            pntMouseLocation = Control.MousePosition
+        ElseIf Control.MousePosition <> pntMouseLocation Then
+            bKillScreenSaver = True
+        End If
+    End Sub
+
     Public Sub StopScreenSaver()
 
         bKillScreenSaver = True
@@ -197,7 +211,7 @@ Public Class frmScreensaver
 
     Public Property ScreenSaverActive() As Boolean
         Get
-
+            Return bIsActive
         End Get
         Set(ByVal Value As Boolean)
 

@@ -17,6 +17,10 @@ Public Class ClsBELNONEXException
         Minor
         Major
         Critical
+        ''' <summary>Not classified: lies outside the None..Critical range, handled by the Unknown flags.</summary>
+        Unknown = 5
+        Danger = Major
+        eFatalError = Critical
     End Enum
 
     Public Enum EPurpose
@@ -24,6 +28,14 @@ Public Class ClsBELNONEXException
         LogOnly
         ShowOnly
         CustomOnly
+        ''' <summary>For no channel of the exception handler.</summary>
+        None
+        General = Any
+        Log = LogOnly
+        Show = ShowOnly
+        Custom = CustomOnly
+        Developer = LogOnly
+        eFunctional = Any
     End Enum
 
     Public TimeStamp As DateTime
@@ -93,9 +105,9 @@ Public Class ClsBELNONEXException
     End Sub
 
     Public Sub New(ByVal AsMessage As String, _
-                   ByVal ASeverity As ClsBELNONEXException.ESeverity, _
-                   ByVal APurpose As ClsBELNONEXException.EPurpose, _
-                   ByVal AInnerException As Exception)
+                   Optional ByVal ASeverity As ClsBELNONEXException.ESeverity = ESeverity.None, _
+                   Optional ByVal APurpose As ClsBELNONEXException.EPurpose = EPurpose.Any, _
+                   Optional ByVal AInnerException As Exception = Nothing)
         MyBase.new(AsMessage, AInnerException)
         Severity = ASeverity
         ' Local time at construction, not when the exception is thrown.

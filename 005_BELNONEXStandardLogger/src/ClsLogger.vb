@@ -14,6 +14,10 @@ Public Class ClsLogger
         InfoLog = 4
         DebugLog = 8
         AllLog = ErrorLog Or EventLog Or InfoLog Or DebugLog
+        ''' <summary>Handled exceptions, written by the exception handler.</summary>
+        NORMAL = 16
+        ''' <summary>Entries that must survive any filter, such as an emergency shut down.</summary>
+        ESSENTIAL = 32
     End Enum
 
     ''' <summary>
