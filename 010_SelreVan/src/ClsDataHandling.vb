@@ -1077,8 +1077,7 @@ Public Class ClsDataHandling
     End Function
 
     ''' <summary>
-    ''' Circular image-only sizes carry two image paths, ImagePathIn and ImagePathOut, while
-    ''' rectangular ones carry a single ImagePath.
+    ''' Image-only sizes carry two image paths, ImagePathIn and ImagePathOut.
     ''' </summary>
     Public Function GetSelectedDamperOnlyImageBySize(ByVal AsTypeName As String, ByVal AfSelectedDiameter As Integer) As DataTable
 
@@ -1108,7 +1107,8 @@ Public Class ClsDataHandling
 
         lDataTable.Columns.Add("Height", GetType(Integer))
         lDataTable.Columns.Add("Width", GetType(Integer))
-        lDataTable.Columns.Add("ImagePath", GetType(String))
+        lDataTable.Columns.Add("ImagePathIn", GetType(String))
+        lDataTable.Columns.Add("ImagePathOut", GetType(String))
 
         For Each lDsRow As DataRow In fdsFireDamperImageRectangular.FireDamperImage.Select(fdsFireDamperImageRectangular.FireDamperImage.TypeNameColumn.ColumnName & "='" & AsTypeName & "'")
             Dim lRowFireDamperImage As dsFireDamperImageRectangular.FireDamperImageRow = lDsRow
@@ -1117,7 +1117,8 @@ Public Class ClsDataHandling
 
                 ldatarow.Item("Height") = lDsrowSize.Height
                 ldatarow.Item("Width") = lDsrowSize.Width
-                ldatarow.Item("ImagePath") = lDsrowSize.ImagePath
+                ldatarow.Item("ImagePathIn") = lDsrowSize.ImagePathIn
+                ldatarow.Item("ImagePathOut") = lDsrowSize.ImagePathOut
 
                 lDataTable.Rows.Add(ldatarow)
             Next

@@ -11,7 +11,6 @@ Imports System.Math
 Partial Public Class ClsFrmMain
     Inherits System.Windows.Forms.Form
 
-    Public WithEvents CtrlForm As ClsCtrlMain
 
     Dim sSelectedTypeName As String
 
