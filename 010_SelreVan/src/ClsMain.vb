@@ -14,10 +14,11 @@ Public Class ClsMain
 #Region " Startup Methods and Event Handlers "
 
     ''' <summary>
-    ''' Runs on the first idle, once Application.Run has started the message loop. The Finally
-    ''' removes the handler so it does not run again, whether start-up succeeded or failed.
+    ''' Runs on the first idle, once Application.Run has started the message loop. The handler is
+    ''' removed first, so the idle raised by DoEvents during start-up does not run it again.
     ''' </summary>
     Private Shared Sub OnApplicationIdle(ByVal sender As Object, ByVal e As EventArgs)
+        RemoveHandler Application.Idle, AddressOf OnApplicationIdle
         FctrlApplication = New ClsCtrlApplication(GetType(ClsCtrlApplication).Assembly)
 
         Try
