@@ -7,6 +7,8 @@ Namespace DevExpress.XtraEditors.Repository
 
     ''' <summary>The limits of a track bar; a change reaches the owning control at once.</summary>
     Public Class RepositoryItemTrackBar
+        Implements System.ComponentModel.ISupportInitialize
+
         Private FiMinimum As Integer = 0
         Private FiMaximum As Integer = 10
         Friend Event LimitsChanged As EventHandler
@@ -32,6 +34,12 @@ Namespace DevExpress.XtraEditors.Repository
                 RaiseEvent LimitsChanged(Me, EventArgs.Empty)
             End Set
         End Property
+
+        Public Sub BeginInit() Implements System.ComponentModel.ISupportInitialize.BeginInit
+        End Sub
+
+        Public Sub EndInit() Implements System.ComponentModel.ISupportInitialize.EndInit
+        End Sub
     End Class
 
     ''' <summary>The two values of a range track bar.</summary>
@@ -134,6 +142,7 @@ Namespace DevExpress.XtraEditors
     ''' </summary>
     Public Class RangeTrackBarControl
         Inherits Control
+        Implements System.ComponentModel.ISupportInitialize
 
         Private Const IMargin As Integer = 8
         Private WithEvents FProperties As New RepositoryItemTrackBar
@@ -215,6 +224,12 @@ Namespace DevExpress.XtraEditors
             Else
                 Value = New TrackBarRange(FValue.Minimum, Math.Max(liValue, FValue.Minimum))
             End If
+        End Sub
+
+        Public Sub BeginInit() Implements System.ComponentModel.ISupportInitialize.BeginInit
+        End Sub
+
+        Public Sub EndInit() Implements System.ComponentModel.ISupportInitialize.EndInit
         End Sub
 
         Protected Overrides Sub OnPaint(ByVal e As PaintEventArgs)

@@ -105,7 +105,7 @@ Namespace DevExpress.XtraNavBar
     ''' <summary>
     ''' A navigation pane: the active group's caption and control container fill the control, and a
     ''' button for each visible group below them lets the user pick a group. Setting ActiveGroup,
-    ''' by code or by the user, raises ActiveGroupChanged.
+    ''' by code or by the user, raises ActiveGroupChanged, except between BeginInit and EndInit.
     ''' </summary>
     Public Class NavBarControl
         Inherits Control
@@ -115,6 +115,7 @@ Namespace DevExpress.XtraNavBar
         Private ReadOnly FCaption As New Label
         Private ReadOnly FButtons As New FlowLayoutPanel
         Private FActiveGroup As NavBarGroup
+        Private FbInitializing As Boolean
 
         Public Event ActiveGroupChanged As NavBarGroupEventHandler
 
@@ -146,7 +147,7 @@ Namespace DevExpress.XtraNavBar
                 If value Is FActiveGroup Then Return
                 FActiveGroup = value
                 RefreshGroups()
-                RaiseEvent ActiveGroupChanged(Me, New NavBarGroupEventArgs(value))
+                If Not FbInitializing Then RaiseEvent ActiveGroupChanged(Me, New NavBarGroupEventArgs(value))
             End Set
         End Property
 
@@ -198,9 +199,11 @@ Namespace DevExpress.XtraNavBar
         End Sub
 
         Public Sub BeginInit() Implements ISupportInitialize.BeginInit
+            FbInitializing = True
         End Sub
 
         Public Sub EndInit() Implements ISupportInitialize.EndInit
+            FbInitializing = False
         End Sub
     End Class
 
