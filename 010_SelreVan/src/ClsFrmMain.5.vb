@@ -91,6 +91,11 @@ Partial Public Class ClsFrmMain
         If Not IsNothing(lReport) Then lReport.ShowPreview()
     End Sub
 
+    ''' <summary>Reloads all data files, as the controller's LoadDataRequest does at start.</summary>
+    Private Sub btnRefresh_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnRefresh.Click
+        CtrlForm.LoadDataRequest()
+    End Sub
+
     ''' <summary>The rows of a result table with the selected row, when it is one of them, first.</summary>
     Private Shared Function OrderedRows(ByVal AResults As DataTable, ByVal ASelected As DataRow) As List(Of DataRow)
         Dim lRows As New List(Of DataRow)

@@ -1,6 +1,7 @@
 Imports System.Reflection
 
 ''' <summary>Forms library: message box, busy screen, splash screen and its facade, system and screensaver forms.</summary>
+<Collection("Forms")>
 Public Class FormsTests
 
     Friend Shared Sub Later(ByVal AAction As Action, Optional ByVal AiMilliseconds As Integer = 200)
@@ -19,22 +20,22 @@ Public Class FormsTests
     <Fact>
     Public Sub SplashFacadeShowsTheCompanyLogoAndProgressText()
         Dim facade As ClsSplashFacade = ClsSplashFacade.Instance
-        facade._ISplashScreen = New ClsSplashScreen
-        facade.Company = EnumCompany.ICT
+        facade._ISplashScreen = New BELNONEX.Standard.Forms.ClsSplashScreen
+        facade.Company = BELNONEX.Standard.Forms.EnumCompany.ICT
         facade.show("Loading", 0)
         Assert.Equal("Loading", facade.Text)
         facade.Text = "Almost"
-        Assert.Equal("Almost", ClsSplashScreen.Text)
+        Assert.Equal("Almost", BELNONEX.Standard.Forms.ClsSplashScreen.Text)
         Assert.Throws(Of ClsBELNONEXException)(Sub() facade.show("Again", 0))
         Threading.Thread.Sleep(50)
         facade.Hide()
         Dim waited As Integer = 0
-        While ClsSplashScreen.Text IsNot Nothing AndAlso waited < 100
+        While BELNONEX.Standard.Forms.ClsSplashScreen.Text IsNot Nothing AndAlso waited < 100
             Application.DoEvents()
             Threading.Thread.Sleep(20)
             waited += 1
         End While
-        Assert.Null(ClsSplashScreen.Text)
+        Assert.Null(BELNONEX.Standard.Forms.ClsSplashScreen.Text)
     End Sub
 
     <Fact>
