@@ -1,0 +1,102 @@
+''' <summary>The BELNONEX.Standard libraries: command line, options, logger, exception handler, controller base.</summary>
+Public Class LibraryTests
+
+    Private Shared Function TempConfig() As String
+        Dim sFile As String = IO.Path.Combine(IO.Path.GetTempPath(), Guid.NewGuid().ToString() & ".config")
+        IO.File.WriteAllText(sFile, "<?xml version=""1.0""?><configuration><appSettings><add key=""Forms.Main.WindowState"" value=""Maximized"" /></appSettings></configuration>")
+        Return sFile
+    End Function
+
+    <Fact>
+    Public Sub CommandLineReportsErrorsBeforeUnsupportedSettings()
+        Dim parser As New ClsCmdLnParser
+        parser.Settings.AddOption(New ClsCmdLnOption("info"), "Info")
+        Dim cfg As ClsCmdLnVariable = parser.Settings.AddVariable(New ClsCmdLnVariable("cfg"), "Config")
+        parser.Parse({"/INFO", "/cfg=a.config", "file.txt"})
+        Assert.True(parser.Settings("info").IsSet)
+        Assert.Equal("a.config", cfg.Value)
+        Assert.Equal("file.txt", parser.Strings(0))
+        Dim ex As ClsBELNONEXCmdLnException = Assert.Throws(Of ClsBELNONEXCmdLnException)(Sub() parser.Parse({"/info", "/info", "/x"}))
+        Assert.Equal(ClsBELNONEXException.ESeverity.Danger, ex.Severity)
+        Assert.Contains("commandline error(s) found", parser.GetErrorText())
+        ex = Assert.Throws(Of ClsBELNONEXCmdLnException)(Sub() parser.Parse({"/x"}))
+        Assert.Equal(ClsBELNONEXException.ESeverity.Warning, ex.Severity)
+        Assert.Contains("/cfg=<Value> : Config", parser.GetHelpText())
+    End Sub
+
+    <Fact>
+    Public Sub OptionsReadUpdateAndBuildTheSettingsTree()
+        Dim sFile As String = TempConfig()
+        Dim options As New ClsOptions(sFile)
+        Assert.Equal("Maximized", options.Items("Forms.Main.WindowState").Value)
+        options.Items("Forms.Main.WindowState").Value = "Normal"
+        Assert.Contains("value=""Normal""", IO.File.ReadAllText(sFile))
+        Dim tree As New TreeView
+        options.GenTreeNodeCollection(tree.Nodes, False)
+        Assert.Equal("WindowState", tree.Nodes(0).Nodes(0).Nodes(0).Text)
+    End Sub
+
+    <Fact>
+    Public Sub ExceptionHandlerLogsAndRaisesByRangeAndPurpose()
+        Dim sPath As String = IO.Path.Combine(IO.Path.GetTempPath(), Guid.NewGuid().ToString()) & "/"
+        Dim logger As New ClsLogger(sPath)
+        Dim handler As New ClsExceptionHandler(logger, True, False)
+        handler.Log = True : handler.LogMinLevel = ClsBELNONEXException.ESeverity.Minor : handler.LogMaxLevel = ClsBELNONEXException.ESeverity.Critical
+        handler.Custom = True : handler.CustomMinLevel = ClsBELNONEXException.ESeverity.Major : handler.CustomMaxLevel = ClsBELNONEXException.ESeverity.Major
+        Dim raised As New List(Of String)
+        AddHandler handler.CustomException, Sub(s, e) raised.Add(e.Message)
+        handler.Handle(New ClsBELNONEXException("major", ClsBELNONEXException.ESeverity.Major, ClsBELNONEXException.EPurpose.General))
+        handler.Handle(New ClsBELNONEXException("log only", ClsBELNONEXException.ESeverity.Major, ClsBELNONEXException.EPurpose.Log))
+        handler.Handle(New ClsBELNONEXException("unknown", ClsBELNONEXException.ESeverity.Unknown, ClsBELNONEXException.EPurpose.General))
+        Assert.Equal({"major"}, raised.ToArray())
+        logger.Flush()
+        Dim text As String = String.Join("", IO.Directory.GetFiles(sPath, "*.txt", IO.SearchOption.AllDirectories).Select(Function(f) IO.File.ReadAllText(f)))
+        Assert.Contains("log only", text)
+        Assert.Contains("Following exception was not handled:", text)
+    End Sub
+
+    Private Class TestApplication
+        Inherits ClsCtrlApplicationBase
+
+        Public ReadOnly Calls As New List(Of String)
+        Private ReadOnly FarrsArguments As String()
+
+        Public Sub New(ByVal AarrsArguments As String())
+            MyBase.New(GetType(LibraryTests).Assembly)
+            FarrsArguments = AarrsArguments
+        End Sub
+
+        Protected Overrides ReadOnly Property CommandLineArguments() As String()
+            Get
+                Return FarrsArguments
+            End Get
+        End Property
+
+        Protected Overrides Sub DefineCommandLineParameters(ByVal ACmdLnSettings As ClsCmdLnSettingOwnCollection)
+            ACmdLnSettings.AddVariable(New ClsCmdLnVariable("cfg", False))
+        End Sub
+
+        Protected Overrides Sub ProcessUnsupportedSettings(ByVal AUnsupportedSettings As ClsStringCollection)
+            Calls.Add("unsupported " & AUnsupportedSettings(0))
+        End Sub
+
+        Protected Overrides Sub InitExceptionHandler(ByVal AExceptionHandler As ClsExceptionHandler)
+            Calls.Add("handler " & Options.Items("Forms.Main.WindowState").Value)
+        End Sub
+
+        Public Overrides Sub Execute()
+        End Sub
+    End Class
+
+    <Fact>
+    Public Sub ApplicationControllerReadsTheConfigFileThatTheCommandLineNames()
+        Dim app As New TestApplication({"/cfg=" & TempConfig(), "/bogus"})
+        app.Initialize()
+        Assert.Equal({"unsupported /bogus", "handler Maximized"}, app.Calls.ToArray())
+        Assert.Equal(FormWindowState.Maximized, ClsCtrlBase.StringToWindowState(app.Options.Items("Forms.Main.WindowState").Value))
+        Assert.Equal("CenterScreen", ClsCtrlBase.StartPositionToString(FormStartPosition.CenterScreen))
+        app.Deinitialize()
+        app.Dispose()
+    End Sub
+
+End Class
