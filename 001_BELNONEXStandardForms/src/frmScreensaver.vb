@@ -190,9 +190,6 @@ Public Class frmScreensaver
     End Sub
 
     ''' <summary>
-    ''' Only sets the flag; the Load loop closes the form when it next checks it.
-    ''' </summary>
-    ''' <summary>
     ''' The first move only records the mouse position; a move away from it ends the screen saver.
     ''' </summary>
     Private Sub picShowImage_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
@@ -203,6 +200,9 @@ Public Class frmScreensaver
         End If
     End Sub
 
+    ''' <summary>
+    ''' Only sets the flag; the Load loop closes the form when it next checks it.
+    ''' </summary>
     Public Sub StopScreenSaver()
 
         bKillScreenSaver = True
