@@ -29,18 +29,24 @@ Partial Public Class ClsFrmMain
                 Dim lResults As DataTable = If(lbCircular, ClsPELMEVAN.SelectedCircularDampers, ClsPELMEVAN.SelectedRectangularDampers)
                 reportDamperData.InternalList = New List(Of ReportDamperDetailInfo)
                 For Each lRow As DataRow In OrderedRows(lResults, lSelected)
-                    Dim lfSpeed As Single = If(lResults.Columns.Contains("Speed"), Convert.ToSingle(lRow("Speed")), Convert.ToSingle(nudDetailSpeed.Value))
+                    ' As the details panel shows a size: the search modes keep the ventilation
+                    ' speed in the row's Speed column, the sizes mode takes it from nudDetailSpeed.
+                    Dim lfVentilationSpeed As Single = If(lResults.Columns.Contains("Speed"), Convert.ToSingle(lRow("Speed")), Convert.ToSingle(nudDetailSpeed.Value))
                     Dim lfSection As Single = Convert.ToSingle(lRow("Section"))
-                    Dim liFlow As Integer = If(lResults.Columns.Contains("Flow"), Convert.ToInt32(lRow("Flow")), Convert.ToInt32(ClsPELMEVAN.CalculateFlow(lfSpeed, lfSection)))
-                    Dim lfPressureLoss As Single = If(lbCircular, ClsPELMEVAN.CalculateNewPresureLossCircular(Convert.ToSingle(lRow("Zeta")), lfSpeed), ClsPELMEVAN.CalculateNewPresureLossRectangular(Convert.ToSingle(lRow("Zeta")), lfSpeed))
+                    Dim lfZeta As Single = Convert.ToSingle(lRow("Zeta"))
+                    Dim lfDhydr As Single = Convert.ToSingle(lRow("Dhydr"))
+                    Dim lfBrutoSection As Single = If(lbCircular, ClsPELMEVAN.CalculateBrutoSectionCircular(Convert.ToSingle(lRow("Diameter"))), ClsPELMEVAN.CalculateBrutoSectionRectangular(Convert.ToSingle(lRow("Width")), Convert.ToSingle(lRow("Height"))))
+                    Dim lfFlow As Single = ClsPELMEVAN.CalculateFlow(lfVentilationSpeed, lfBrutoSection)
+                    Dim lfDamperSpeed As Single = ClsPELMEVAN.CalculateSpeed(lfFlow, lfSection)
                     If lbCircular Then
-                        reportDamperData.InternalList.Add(New ReportDamperDetailInfo(Convert.ToInt32(lRow("Diameter")), Convert.ToBoolean(lRow("Valid")), Convert.ToDouble(lRow("Zeta")), Convert.ToDouble(lRow("Dhydr")), ClsPELMEVAN.CalculateVentilationSpeed(lfSpeed, lfSection, Convert.ToSingle(lRow("Diameter"))), lfSpeed, liFlow, lfSection, Convert.ToDouble(lRow("BrutoSection")), 0, lfPressureLoss))
+                        reportDamperData.InternalList.Add(New ReportDamperDetailInfo(Convert.ToInt32(lRow("Diameter")), Convert.ToBoolean(lRow("Valid")), lfZeta, lfDhydr, lfVentilationSpeed, lfDamperSpeed, Convert.ToInt32(lfFlow), lfSection, lfBrutoSection, ClsPELMEVAN.CalculateNewAcousticPowerCircular(lfVentilationSpeed, lfDhydr, Convert.ToSingle(lRow("AcParA")), Convert.ToSingle(lRow("AcParB")), Convert.ToSingle(lRow("AcParC"))), ClsPELMEVAN.CalculateNewPresureLossCircular(lfZeta, lfVentilationSpeed)))
                     Else
-                        reportDamperData.InternalList.Add(New ReportDamperDetailInfo(Convert.ToInt32(lRow("Width")), Convert.ToInt32(lRow("Height")), Convert.ToBoolean(lRow("Valid")), Convert.ToDouble(lRow("Zeta")), Convert.ToDouble(lRow("Dhydr")), ClsPELMEVAN.CalculateVentilationSpeed(lfSpeed, lfSection, Convert.ToSingle(lRow("Width")), Convert.ToSingle(lRow("Height"))), lfSpeed, liFlow, lfSection, Convert.ToDouble(lRow("BrutoSection")), 0, lfPressureLoss))
+                        reportDamperData.InternalList.Add(New ReportDamperDetailInfo(Convert.ToInt32(lRow("Width")), Convert.ToInt32(lRow("Height")), Convert.ToBoolean(lRow("Valid")), lfZeta, lfDhydr, lfVentilationSpeed, lfDamperSpeed, Convert.ToInt32(lfFlow), lfSection, lfBrutoSection, ClsPELMEVAN.CalculateNewAcousticPowerRectangular(lfVentilationSpeed, lfDhydr, Convert.ToSingle(lRow("AcParA")), Convert.ToSingle(lRow("AcParB")), Convert.ToSingle(lRow("AcParC"))), ClsPELMEVAN.CalculateNewPresureLossRectangular(lfZeta, lfVentilationSpeed)))
                     End If
                 Next
-                reportDamperData.SelectedDamperAvailable = Not IsNothing(lSelected)
-                reportDamperData.SelectedDamper = currentScreenshotImage
+                TakeScreenshots()
+                reportDamperData.SelectedDamperAvailable = Not IsNothing(lSelected) AndAlso pnlDetails.Visible
+                reportDamperData.SelectedDamper = currentDetailScreenshotImage
                 reportDamperData.SelectionCriteria = NavBarControl1.ActiveGroup.Caption
                 reportDamperData.DamperTypeName = ClsPELMEVAN.SelectedTypeName
                 If lbCircular Then
@@ -94,6 +100,80 @@ Partial Public Class ClsFrmMain
     ''' <summary>Reloads all data files, as the controller's LoadDataRequest does at start.</summary>
     Private Sub btnRefresh_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnRefresh.Click
         CtrlForm.LoadDataRequest()
+    End Sub
+
+    ''' <summary>
+    ''' Takes the screenshots of the result grid and of the selected damper's details that the
+    ''' report and the printed page show, at desiredResolution; the ones they replace are disposed.
+    ''' The window is repainted first, so no closed dialog is left in the picture.
+    ''' </summary>
+    Private Sub TakeScreenshots()
+        Refresh()
+        If Not IsNothing(currentScreenshotImage) Then currentScreenshotImage.Dispose()
+        If Not IsNothing(currentDetailScreenshotImage) Then currentDetailScreenshotImage.Dispose()
+        currentScreenshotImage = Screenshot(pnlResults)
+        currentDetailScreenshotImage = Screenshot(pnlDetails)
+    End Sub
+
+    ''' <summary>What the screen shows of a control; blank while the control is hidden.</summary>
+    Private Shared Function Screenshot(ByVal AControl As Control) As Bitmap
+        Dim lImage As New Bitmap(Math.Max(AControl.Width, 1), Math.Max(AControl.Height, 1))
+        If AControl.Visible Then
+            Using lGraphics As Graphics = Graphics.FromImage(lImage)
+                lGraphics.CopyFromScreen(AControl.PointToScreen(Point.Empty), Point.Empty, AControl.Size)
+            End Using
+        End If
+        lImage.SetResolution(desiredResolution, desiredResolution)
+        Return lImage
+    End Function
+
+    ''' <summary>
+    ''' Before each print or preview: the screenshots, taken while no dialog covers the window, and
+    ''' the printer and page settings chosen in the setup and print dialogs.
+    ''' </summary>
+    Private Sub PreparePrint()
+        TakeScreenshots()
+        print_document.PrinterSettings = DefaultPrinterSettings
+        print_document.DefaultPageSettings = DefaultPageSettings
+    End Sub
+
+    Private Sub btnPrint_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnPrint.Click
+        PreparePrint()
+        print_document.Print()
+    End Sub
+
+    Private Sub PrintPreview_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuPrintPreview.Click, btnPrintPreview.ItemClick
+        PreparePrint()
+        PrintPreviewDialog1.Document = print_document
+        PrintPreviewDialog1.ShowDialog(Me)
+    End Sub
+
+    ''' <summary>The dialog changes DefaultPageSettings and DefaultPrinterSettings in place on OK.</summary>
+    Private Sub PrintSetup_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuPrintSetup.Click, btnPrintSetup.ItemClick
+        PageSetupDialog1.PageSettings = DefaultPageSettings
+        PageSetupDialog1.PrinterSettings = DefaultPrinterSettings
+        PageSetupDialog1.ShowDialog(Me)
+    End Sub
+
+    Private Sub mnuPrintDialog_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuPrintDialog.Click
+        PreparePrint()
+        PrintDialog1.Document = print_document
+        If PrintDialog1.ShowDialog(Me) = DialogResult.OK Then print_document.Print()
+    End Sub
+
+    ''' <summary>
+    ''' One page: the type name, then the result grid and the details, each at desiredResolution
+    ''' pixels an inch (page units are hundredths of an inch) and shrunk to the margins' width.
+    ''' </summary>
+    Private Sub print_document_PrintPage(ByVal sender As Object, ByVal e As Printing.PrintPageEventArgs) Handles print_document.PrintPage
+        Dim lfTop As Single = e.MarginBounds.Top
+        e.Graphics.DrawString(lblTypeBig.Text, lblTypeBig.Font, Brushes.Black, e.MarginBounds.Left, lfTop)
+        lfTop += lblTypeBig.Font.GetHeight(e.Graphics) + 10
+        For Each lImage As Bitmap In New Bitmap() {currentScreenshotImage, currentDetailScreenshotImage}
+            Dim lfScale As Single = Math.Min(100.0F / desiredResolution, CSng(e.MarginBounds.Width / lImage.Width))
+            e.Graphics.DrawImage(lImage, e.MarginBounds.Left, lfTop, lImage.Width * lfScale, lImage.Height * lfScale)
+            lfTop += lImage.Height * lfScale + 10
+        Next
     End Sub
 
     ''' <summary>The rows of a result table with the selected row, when it is one of them, first.</summary>

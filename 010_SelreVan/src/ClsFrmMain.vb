@@ -118,7 +118,7 @@ Partial Public Class ClsFrmMain
     ''' printing document objects
     ''' </summary>
     ''' <remarks></remarks>
-    Private print_document As New Printing.PrintDocument()
+    Private WithEvents print_document As New Printing.PrintDocument()
     ''' <summary>
     ''' Both settings objects start out from the system default printer.
     ''' </summary>

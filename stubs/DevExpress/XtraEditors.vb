@@ -88,7 +88,8 @@ Namespace DevExpress.XtraEditors
 
         Protected Overrides Sub OnClick(ByVal e As EventArgs)
             Dim lPopup As DevExpress.XtraBars.PopupMenu = TryCast(DropDownControl, DevExpress.XtraBars.PopupMenu)
-            If Not IsNothing(lPopup) AndAlso PointToClient(Control.MousePosition).X >= Width - IArrowWidth Then
+            Dim lMouse As Point = PointToClient(Control.MousePosition)
+            If Not IsNothing(lPopup) AndAlso ClientRectangle.Contains(lMouse) AndAlso lMouse.X >= Width - IArrowWidth Then
                 lPopup.ShowPopup(PointToScreen(New Point(0, Height)))
             Else
                 MyBase.OnClick(e)

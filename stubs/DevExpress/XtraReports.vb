@@ -43,7 +43,7 @@ Namespace DevExpress.XtraReports.UI
                     For Each lItem As Object In CType(lValue, IEnumerable)
                         Dim lsbItem As New StringBuilder
                         AppendObject(lsbItem, lItem, "")
-                        Asb.AppendLine(AsIndent & "  - " & lsbItem.ToString().Replace(vbCrLf, "; ").TrimEnd(" "c, ";"c))
+                        Asb.AppendLine(AsIndent & "  - " & lsbItem.ToString().Replace(Environment.NewLine, "; ").TrimEnd(" "c, ";"c))
                     Next
                 ElseIf TypeOf lValue Is Image Then
                     Asb.AppendLine(AsIndent & lProperty.Name & ": [image " & CType(lValue, Image).Width & "x" & CType(lValue, Image).Height & "]")
