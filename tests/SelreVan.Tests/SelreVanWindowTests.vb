@@ -35,11 +35,14 @@ Public Class SelreVanProgram
     ''' here, so the data locations climb from it to the data beside the tests.
     ''' </summary>
     Public Shared Function NewConfigFile() As String
-        Dim sBase As String = AppDomain.CurrentDomain.BaseDirectory.TrimEnd("/"c)
-        Dim sClimb As String = String.Concat(Enumerable.Repeat("/..", Application.StartupPath.Split("/"c).Length)) & sBase
         Dim sFile As String = IO.Path.GetTempFileName()
-        IO.File.WriteAllText(sFile, IO.File.ReadAllText(IO.Path.Combine(sBase, "SelreVan.exe.config")).Replace("""\Data", """" & sClimb & "/Data"))
+        IO.File.WriteAllText(sFile, IO.File.ReadAllText(IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "SelreVan.exe.config")).Replace("""\Data", """" & FromStartupPath("/Data")))
         Return sFile
+    End Function
+
+    ''' <summary>A location in the tests' folder, named as the program names its data: after Application.StartupPath.</summary>
+    Public Shared Function FromStartupPath(ByVal AsLocation As String) As String
+        Return String.Concat(Enumerable.Repeat("/..", Application.StartupPath.Split("/"c).Length)) & AppDomain.CurrentDomain.BaseDirectory.TrimEnd("/"c) & AsLocation
     End Function
 
     ''' <summary>Starts the program and waits until its splash screen is gone.</summary>
