@@ -54,4 +54,51 @@ Public Class FormsTests
         Assert.False(frm.ScreenSaverActive)
     End Sub
 
+    Private Shared Sub Type(ByVal ATarget As Control, ByVal AsText As String)
+        For Each c As Char In AsText
+            Raise(ATarget, "OnKeyPress", New KeyPressEventArgs(c))
+        Next
+    End Sub
+
+    <Fact>
+    Public Sub MessageBoxShowsItsDetailsOnlyAfterTheKeyword()
+        Dim heights As New List(Of Integer)
+        Later(Sub()
+                  Dim box As ClsFrmMessageBox = Application.OpenForms.OfType(Of ClsFrmMessageBox)().Single()
+                  Assert.False(box.btnDetails.Visible)
+                  Assert.Equal("the details", box.tbxDetails.Text)
+                  heights.Add(box.Height)
+                  Type(box.btnClose, "admin")
+                  heights.Add(box.Height)
+                  box.btnClose.PerformClick()
+              End Sub)
+        ClsFrmMessageBox.Show("Something failed", "the details", "Title", True, MessageBoxIcon.Error)
+        Assert.True(heights(1) > heights(0))
+    End Sub
+
+    <Fact>
+    Public Sub BusyScreenShowsOneAtATime()
+        ClsBusy.Show("Working", "Busy")
+        Assert.True(ClsBusy.IsShowing)
+        Assert.Equal("Working", ClsBusy.ProgressText)
+        Assert.Throws(Of ClsBELNONEXException)(Sub() ClsBusy.Show("Again", "Busy"))
+        ClsBusy.Hide()
+        Assert.False(ClsBusy.IsShowing)
+    End Sub
+
+    <Fact>
+    Public Sub AboutFillsFromTheAssemblyAndTheCompany()
+        Dim sTitle As String = Nothing
+        Dim sLink As String = Nothing
+        Later(Sub()
+                  Dim about As BELNONEX.Standard.ControllerEx.ClsFrmAbout = Application.OpenForms.OfType(Of BELNONEX.Standard.ControllerEx.ClsFrmAbout)().Single()
+                  sTitle = about.lblAssemblyTitle.Text
+                  sLink = about.lnkCompanyWebsite.Text
+                  about.btnOK.PerformClick()
+              End Sub)
+        BELNONEX.Standard.ControllerEx.ClsFrmAbout.Execute(New ClsAssemblyInfo(GetType(SelreVan.ClsMain).Assembly), BELNONEX.Standard.Forms.EnumCompany.ICT_Systems)
+        Assert.Equal("SelreVan", sTitle)
+        Assert.Equal("www.partner.example", sLink)
+    End Sub
+
 End Class

@@ -99,4 +99,30 @@ Public Class LibraryTests
         app.Dispose()
     End Sub
 
+    <Fact>
+    Public Sub OptionsDialogEditsASettingAndWritesItBack()
+        Dim sFile As String = TempConfig()
+        FormsTests.Later(Sub()
+                  Dim frm As ClsFrmOptions = Application.OpenForms.OfType(Of ClsFrmOptions)().Single()
+                  frm.tvwSettings.SelectedNode = frm.tvwSettings.Nodes(0).Nodes(0).Nodes(0)
+                  frm.tbxString.Text = "Minimized"
+                  FormsTests.Raise(frm.tbxString, "OnKeyPress", New KeyPressEventArgs(ControlChars.Cr))
+                  frm.Close()
+              End Sub)
+        ClsFrmOptions.Execute(New ClsOptions(sFile))
+        Assert.Equal("Minimized", New ClsOptions(sFile).Items("Forms.Main.WindowState").Value)
+    End Sub
+
+    <Fact>
+    Public Sub LoggerWritesEntriesToTheirFilesWhenFlushed()
+        Dim sPath As String = IO.Path.Combine(IO.Path.GetTempPath(), Guid.NewGuid().ToString()) & "/"
+        Dim logger As New ClsLogger(sPath)
+        logger.Write(ClsLogger.LogTypeEnum.ErrorLog, "disk full")
+        logger.Write("Custom", "own log")
+        logger.Flush()
+        Dim files As String() = IO.Directory.GetFiles(sPath, "*.txt", IO.SearchOption.AllDirectories)
+        Assert.Contains(files, Function(f) IO.File.ReadAllText(f).Contains("disk full"))
+        Assert.Contains(files, Function(f) IO.File.ReadAllText(f).Contains("own log"))
+    End Sub
+
 End Class

@@ -1,0 +1,80 @@
+Imports BELNONEX.Standard.Security
+
+''' <summary>BELNONEX.Standard's helpers and BELNONEX.Standard.Security's groups.</summary>
+Public Class StandardTests
+
+    <Fact>
+    Public Sub SequenceStepsWrapsOrStopsAtItsMaximumAndRefusesABadDomain()
+        Dim looping As New ClsSequence("loop", 0, 10, 4, True)
+        Assert.Equal({0, 4, 8, 0}, Enumerable.Range(0, 4).Select(Function(i) looping.MoveNext()).ToArray())
+        Dim once As New ClsSequence("once", 0, 4, 4)
+        once.MoveNext()
+        once.MoveNext()
+        Assert.Throws(Of ClsBELNONEXSequenceException)(Function() once.MoveNext())
+        Assert.Throws(Of ClsBELNONEXSequenceException)(Function() New ClsSequence("bad", 5, 1))
+    End Sub
+
+    <Fact>
+    Public Sub StringsWrapAndSizeAndInputKeysFollowTheNumberRules()
+        Assert.Equal(3, ClsStrings.CountLines("a" & vbCrLf & "b" & vbCrLf & "c", 0))
+        Assert.Equal("ab", ClsStrings.PCharToString({"a"c, "b"c, Nothing, "c"c}, 4))
+        Assert.Equal("512 B", ClsStrings.PrettyByteSize(512))
+        Assert.Equal((1.5).ToString("0.00") & " KB", ClsStrings.PrettyByteSize(1536))
+        Assert.True(ClsInputUtils.IsAllowedForInteger("", "-"c, 0))
+        Assert.False(ClsInputUtils.IsAllowedForInteger("-1", "-"c, 0))
+        Assert.False(ClsInputUtils.IsAllowedForInteger("-1", "2"c, 0))
+        Assert.True(ClsInputUtils.IsAllowedForFloat("12", "."c, 2))
+        Assert.False(ClsInputUtils.IsAllowedForFloat("1.2", "."c, 3))
+    End Sub
+
+    Private Shared Function Tree(ByVal ParamArray AarrsPaths As String()) As TreeNodeCollection
+        Dim view As New TreeView
+        For Each sPath As String In AarrsPaths
+            Dim nodes As TreeNodeCollection = view.Nodes
+            For Each sText As String In sPath.Split("."c)
+                nodes = If(nodes.Cast(Of TreeNode)().FirstOrDefault(Function(n) n.Text = sText), nodes.Add(sText)).Nodes
+            Next
+        Next
+        Return view.Nodes
+    End Function
+
+    Private Shared Function Paths(ByVal ANodes As TreeNodeCollection) As String()
+        Return ANodes.Cast(Of TreeNode)().SelectMany(Function(n) {n.Text}.Concat(Paths(n.Nodes).Select(Function(p) n.Text & "." & p))).ToArray()
+    End Function
+
+    <Fact>
+    Public Sub TreeMergerMergesAndEqualizesByText()
+        Assert.Equal({"A", "A.B", "A.C", "D"}, Paths(ClsTreeMerger.MergeNodes(Tree("A.B"), Tree("A.C", "D"))))
+        Dim subject As TreeNodeCollection = Tree("A.B", "X")
+        ClsTreeMerger.Equalize(subject, Tree("A.C", "D"))
+        Assert.Equal({"A", "A.C", "D"}, Paths(subject))
+    End Sub
+
+    <Fact>
+    Public Sub ProcessesAreDescribedFoundAgainAndKilled()
+        Dim sName As String = Guid.NewGuid().ToString()
+        Assert.False(ClsPrevInstance.FirstInstanceAlreadyStarted(sName))
+        Assert.True(ClsPrevInstance.FirstInstanceAlreadyStarted(sName))
+        Dim sleeper As Process = Process.Start("sleep", "60")
+        Assert.StartsWith("sleep" & vbTab, ClsProcessInfo.InfoOnProcess("sleep"))
+        ClsProcessKiller.KillProcess("sleep")
+        Assert.True(sleeper.WaitForExit(5000))
+    End Sub
+
+    <Fact>
+    Public Sub GroupsCoverLowerWeightsOfTheirFamilyAndAreFoundByName()
+        Dim user As New ClsGroup("Users", "Users", 1, 1)
+        Dim admin As New ClsGroup("Admins", "Administrators", 1, 2)
+        Dim other As New ClsGroup("Sales", 5)
+        Assert.True(admin.Covers(user))
+        Assert.False(user.Covers(admin))
+        Assert.False(admin.Covers(other))
+        Dim groups As New ClsGroupCollection
+        groups.Add(user)
+        groups.Add(admin)
+        Assert.Same(admin, groups("Admins"))
+        groups.Delete(user)
+        Assert.Equal(0, groups.IndexOf("Admins"))
+    End Sub
+
+End Class
