@@ -1,4 +1,5 @@
 ''' <summary>The BELNONEX.Standard libraries: command line, options, logger, exception handler, controller base.</summary>
+<Collection("Forms")>
 Public Class LibraryTests
 
     Private Shared Function TempConfig() As String

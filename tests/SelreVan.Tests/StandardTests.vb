@@ -1,6 +1,7 @@
 Imports BELNONEX.Standard.Security
 
 ''' <summary>BELNONEX.Standard's helpers and BELNONEX.Standard.Security's groups.</summary>
+<Collection("Forms")>
 Public Class StandardTests
 
     <Fact>
@@ -55,9 +56,12 @@ Public Class StandardTests
         Dim sName As String = Guid.NewGuid().ToString()
         Assert.False(ClsPrevInstance.FirstInstanceAlreadyStarted(sName))
         Assert.True(ClsPrevInstance.FirstInstanceAlreadyStarted(sName))
-        Dim sleeper As Process = Process.Start("sleep", "60")
-        Assert.StartsWith("sleep" & vbTab, ClsProcessInfo.InfoOnProcess("sleep"))
-        ClsProcessKiller.KillProcess("sleep")
+        ' A copy of sleep under its own name, so no other process of the machine is killed.
+        Dim sSleeper As String = IO.Path.Combine(IO.Path.GetTempPath(), "svsleeper")
+        IO.File.Copy("/bin/sleep", sSleeper, True)
+        Dim sleeper As Process = Process.Start(sSleeper, "60")
+        Assert.StartsWith("svsleeper" & vbTab, ClsProcessInfo.InfoOnProcess("svsleeper"))
+        ClsProcessKiller.KillProcess("svsleeper")
         Assert.True(sleeper.WaitForExit(5000))
     End Sub
 
