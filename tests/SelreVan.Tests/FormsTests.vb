@@ -4,11 +4,21 @@ Imports System.Reflection
 <Collection("Forms")>
 Public Class FormsTests
 
+    ''' <summary>
+    ''' Runs the action on the message loop after the delay. While it fails, as when the form it
+    ''' looks for is not open yet, it is tried again every 100 ms for at most ten seconds.
+    ''' </summary>
     Friend Shared Sub Later(ByVal AAction As Action, Optional ByVal AiMilliseconds As Integer = 200)
         Dim t As New Windows.Forms.Timer With {.Interval = AiMilliseconds}
+        Dim dtEnd As Date = Now.AddSeconds(10)
         AddHandler t.Tick, Sub()
                                t.Stop()
-                               AAction()
+                               t.Interval = 100
+                               Try
+                                   AAction()
+                               Catch ex As Exception When Now < dtEnd
+                                   t.Start()
+                               End Try
                            End Sub
         t.Start()
     End Sub
