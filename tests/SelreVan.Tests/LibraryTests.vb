@@ -126,4 +126,19 @@ Public Class LibraryTests
         Assert.Contains(files, Function(f) IO.File.ReadAllText(f).Contains("own log"))
     End Sub
 
+    <Fact>
+    Public Sub ExceptionHandlerShowsTheExceptionsOfItsShowRange()
+        Dim handler As New ClsExceptionHandler(New ClsLogger(IO.Path.GetTempPath() & Guid.NewGuid().ToString() & "/"), False, False)
+        handler.Show = True : handler.ShowMinLevel = ClsBELNONEXException.ESeverity.Major : handler.ShowMaxLevel = ClsBELNONEXException.ESeverity.Major
+        Dim shown As New List(Of String)
+        FormsTests.Later(Sub()
+                             Dim box As ClsFrmMessageBox = Application.OpenForms.OfType(Of ClsFrmMessageBox)().Single()
+                             shown.Add(box.lblMessage.Text)
+                             box.btnClose.PerformClick()
+                         End Sub)
+        handler.Handle(New ClsBELNONEXException("major", ClsBELNONEXException.ESeverity.Major, ClsBELNONEXException.EPurpose.Show))
+        handler.Handle(New ClsBELNONEXException("minor", ClsBELNONEXException.ESeverity.Minor, ClsBELNONEXException.EPurpose.Show))
+        Assert.Equal({"major"}, shown.ToArray())
+    End Sub
+
 End Class

@@ -81,4 +81,12 @@ Public Class StandardTests
         Assert.Equal(0, groups.IndexOf("Admins"))
     End Sub
 
+    <Fact>
+    Public Sub UserSecurityChecksTheProcessUsersGroups()
+        Dim principal As Security.Principal.WindowsPrincipal = ClsUserSecurity.GetPrincipal(Security.Principal.WindowsIdentity.GetCurrent())
+        ' Debian gives each user a group of its own name.
+        Assert.True(ClsUserSecurity.IsInGroup(principal, New ClsGroup(Environment.UserName, 1)))
+        Assert.False(ClsUserSecurity.IsInGroup(principal, New ClsGroup("no-such-group-" & Guid.NewGuid().ToString("N").Substring(0, 8), 1)))
+    End Sub
+
 End Class
