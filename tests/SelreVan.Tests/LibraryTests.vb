@@ -141,4 +141,14 @@ Public Class LibraryTests
         Assert.Equal({"major"}, shown.ToArray())
     End Sub
 
+    <Fact>
+    Public Sub CriticalExceptionEndsTheProgram()
+        Dim handler As New ClsExceptionHandler(New ClsLogger(IO.Path.GetTempPath() & Guid.NewGuid().ToString() & "/"), True, False)
+        Dim window As New Form
+        window.Show()
+        handler.Handle(New ClsBELNONEXException("fatal", ClsBELNONEXException.ESeverity.Critical, ClsBELNONEXException.EPurpose.Log))
+        Application.DoEvents()
+        Assert.False(window.Visible)
+    End Sub
+
 End Class
