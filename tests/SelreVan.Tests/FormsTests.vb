@@ -111,4 +111,23 @@ Public Class FormsTests
         Assert.Equal("www.partner.example", sLink)
     End Sub
 
+    ''' <summary>The system form's lists. Its Load also lists the process modules, which takes minutes under Mono.</summary>
+    Private Class SystemForm
+        Inherits ClsFrmSystem
+        Public Function Fill() As TreeNode
+            InitSystemInfo(lvwSystem.Items)
+            InitWMIClasses()
+            Return WMIClasses
+        End Function
+    End Class
+
+    <Fact>
+    Public Sub SystemFormListsTheSystemInformationAndTheWmiClasses()
+        Using frm As New SystemForm
+            Dim classes As TreeNode = frm.Fill()
+            Assert.Equal(Environment.MachineName, frm.lvwSystem.Items.Cast(Of ListViewItem)().Single(Function(i) i.Text = "ComputerName").SubItems(1).Text)
+            Assert.NotEmpty(classes.Nodes)
+        End Using
+    End Sub
+
 End Class

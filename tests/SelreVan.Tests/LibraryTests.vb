@@ -32,6 +32,10 @@ Public Class LibraryTests
         Assert.Equal("Maximized", options.Items("Forms.Main.WindowState").Value)
         options.Items("Forms.Main.WindowState").Value = "Normal"
         Assert.Contains("value=""Normal""", IO.File.ReadAllText(sFile))
+        options.Settings.Add("Extra.Count", "3", ClsSetting.TType._Integer, True)
+        Assert.Contains("key=""Extra.Count""", IO.File.ReadAllText(sFile))
+        options.Settings.RemoveByKey(options.Items("Extra.Count"))
+        Assert.DoesNotContain("Extra.Count", IO.File.ReadAllText(sFile))
         Dim tree As New TreeView
         options.GenTreeNodeCollection(tree.Nodes, False)
         Assert.Equal("WindowState", tree.Nodes(0).Nodes(0).Nodes(0).Text)

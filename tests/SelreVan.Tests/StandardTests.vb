@@ -65,8 +65,17 @@ Public Class StandardTests
         Assert.True(sleeper.WaitForExit(5000))
     End Sub
 
+    Private Class SalesGroups
+        Inherits ClsApplicationGroupsBase
+        Protected Overrides Sub CreateGroups()
+            Add(New ClsGroup("Users", "Users", 1, 1))
+            Add(New ClsGroup("Admins", "Administrators", 1, 2))
+        End Sub
+    End Class
+
     <Fact>
     Public Sub GroupsCoverLowerWeightsOfTheirFamilyAndAreFoundByName()
+        Assert.Equal(2, New SalesGroups().Count)
         Dim user As New ClsGroup("Users", "Users", 1, 1)
         Dim admin As New ClsGroup("Admins", "Administrators", 1, 2)
         Dim other As New ClsGroup("Sales", 5)
