@@ -345,8 +345,7 @@ Partial Public Class ClsFrmMain
             ' Image-only types show curve images whose file paths come from the row's ImagePathIn
             ' and ImagePathOut columns.
             Case ClsPELMEVAN.FileType.CircularFireDamperOnlyImage, ClsPELMEVAN.FileType.RectangularFireDamperOnlyImage
-                picCurveImageIn.BackgroundImage = System.Drawing.Image.FromFile(CType(ClsPELMEVAN.SelectedDamper("ImagePathIn"), String))
-                picCurveImageOut.BackgroundImage = System.Drawing.Image.FromFile(CType(ClsPELMEVAN.SelectedDamper("ImagePathOut"), String))
+                FillImage()
         End Select
     End Sub
     ''' <summary>

@@ -41,8 +41,6 @@ Public Class ClsMain
 
             MessageBox.Show("A fatal error occurred: " & vbNewLine & vbNewLine & ex.Message, "Fatal error", MessageBoxButtons.OK, MessageBoxIcon.Error)
             Application.Exit()
-        Finally
-            RemoveHandler Application.Idle, AddressOf OnApplicationIdle
         End Try
     End Sub
 

@@ -301,11 +301,15 @@ Public Class SelreVanWindowTests
         Frm.cboxLanguages.Text = "English"
     End Sub
 
+    ''' <summary>The form's print document.</summary>
+    Private Function PrintDocument() As Printing.PrintDocument
+        Return CType(GetType(ClsFrmMain).GetProperty("print_document", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(Frm), Printing.PrintDocument)
+    End Function
+
     ''' <summary>Records each page that the form's print document prints from now on.</summary>
     Private Function WatchPages() As List(Of Printing.PrintPageEventArgs)
-        Dim doc As Printing.PrintDocument = CType(GetType(ClsFrmMain).GetProperty("print_document", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(Frm), Printing.PrintDocument)
         Dim pages As New List(Of Printing.PrintPageEventArgs)
-        AddHandler doc.PrintPage, Sub(sender, e) pages.Add(e)
+        AddHandler PrintDocument().PrintPage, Sub(sender, e) pages.Add(e)
         Return pages
     End Function
 
@@ -342,7 +346,7 @@ Public Class SelreVanWindowTests
                          End Sub, 500)
         Frm.mnuPrintDialog.PerformClick()
         Assert.True(pages.Single().PageSettings.Landscape)
-        Assert.Equal(2, CType(GetType(ClsFrmMain).GetProperty("print_document", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(Frm), Printing.PrintDocument).PrinterSettings.Copies)
+        Assert.Equal(2, PrintDocument().PrinterSettings.Copies)
     End Sub
 
     <Fact>
