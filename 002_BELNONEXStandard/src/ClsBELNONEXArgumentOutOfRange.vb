@@ -45,8 +45,8 @@ Public Class ClsBELNONEXArgumentOutOfRange
     Public Sub New(ByVal AsArgumentName As String, _
                    ByVal AsArgumentValue As String, _
                    ByVal AsMessage As String, _
-                   ByVal ASeverity As ClsBELNONEXException.ESeverity, _
-                   ByVal APurpose As ClsBELNONEXException.EPurpose)
+                   Optional ByVal ASeverity As ClsBELNONEXException.ESeverity = ESeverity.None, _
+                   Optional ByVal APurpose As ClsBELNONEXException.EPurpose = EPurpose.Any)
         Me.New(AsArgumentName, _
                AsArgumentValue, _
                AsMessage, _

@@ -78,11 +78,7 @@ Public Class ClsTreeMerger
                     ResultTreeNode = TempResultTreeNode
                 End If
             Next
-            If IsNothing(ResultTreeNode) Then
-                If Not IsNothing(TempResultTreeNode) Then
-                    AResultNode.Add(Clone(TempResultTreeNode))
-                End If
-            Else
+            If Not IsNothing(ResultTreeNode) Then
                 NodeMerging(ResultTreeNode.Nodes, SourceTreeNode.Nodes)
             End If
         Next

@@ -29,6 +29,7 @@ Public Class ClsGroupCollection
 				Return liIndex
 			End If
 		Next
+		Return -1
 	End Function
 
 	Default Public Overridable ReadOnly Property Items(ByVal AiIndex As Integer) As ClsGroup

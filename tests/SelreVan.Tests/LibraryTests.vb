@@ -30,6 +30,7 @@ Public Class LibraryTests
         Dim sFile As String = TempConfig()
         Dim options As New ClsOptions(sFile)
         Assert.Equal("Maximized", options.Items("Forms.Main.WindowState").Value)
+        Assert.Equal("No.Such.Key", Assert.Throws(Of ClsBELNONEXArgumentOutOfRange)(Function() options.Items("No.Such.Key")).ArgumentValue)
         options.Items("Forms.Main.WindowState").Value = "Normal"
         Assert.Contains("value=""Normal""", IO.File.ReadAllText(sFile))
         options.Settings.Add("Extra.Count", "3", ClsSetting.TType._Integer, True)

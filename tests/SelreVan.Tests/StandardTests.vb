@@ -45,7 +45,7 @@ Public Class StandardTests
 
     <Fact>
     Public Sub TreeMergerMergesAndEqualizesByText()
-        Assert.Equal({"A", "A.B", "A.C", "D"}, Paths(ClsTreeMerger.MergeNodes(Tree("A.B"), Tree("A.C", "D"))))
+        Assert.Equal({"A", "A.B", "A.E", "A.C", "F", "D", "D.G"}, Paths(ClsTreeMerger.MergeNodes(Tree("A.B", "A.E", "F"), Tree("A.C", "D.G"))))
         Dim subject As TreeNodeCollection = Tree("A.B", "X")
         ClsTreeMerger.Equalize(subject, Tree("A.C", "D"))
         Assert.Equal({"A", "A.C", "D"}, Paths(subject))
@@ -88,6 +88,8 @@ Public Class StandardTests
         Assert.Same(admin, groups("Admins"))
         groups.Delete(user)
         Assert.Equal(0, groups.IndexOf("Admins"))
+        Assert.Equal(-1, groups.IndexOf("no-such-group"))
+        Assert.Throws(Of ArgumentOutOfRangeException)(Function() groups("no-such-group"))
     End Sub
 
     <Fact>
