@@ -128,11 +128,15 @@ Partial Public Class ClsFrmMain
     End Function
 
     ''' <summary>
-    ''' Before each print or preview: the screenshots, taken while no dialog covers the window, and
-    ''' the printer and page settings chosen in the setup and print dialogs.
+    ''' Before each print or preview: the screenshots, taken while no dialog covers the window, the
+    ''' printer and page settings chosen in the setup and print dialogs, and a plain printing
+    ''' controller. Mono's preview and print dialog leave their own controllers on the document,
+    ''' and the preview keeps one it finds there, so a print after a preview would only be
+    ''' previewed and a preview after the print dialog would be printed.
     ''' </summary>
     Private Sub PreparePrint()
         TakeScreenshots()
+        print_document.PrintController = New Printing.StandardPrintController
         print_document.PrinterSettings = DefaultPrinterSettings
         print_document.DefaultPageSettings = DefaultPageSettings
     End Sub

@@ -193,6 +193,7 @@ Public Class SelreVanWindowTests
         Frm.cboxLanguages.Text = "Nederlands"
         Application.DoEvents()
         Assert.Equal("Max. debiet", Frm.lblMaxFlow.Text)
+        Assert.Equal("Andere mogelijkheden", CType(GetType(ClsFrmMain).GetField("reportDamperData", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(Frm), ReportDamperInfo).OtherPossibilitiesTranslation)
         Frm.cboxLanguages.Text = "English"
         Application.DoEvents()
         Assert.Equal("Max. flow", Frm.lblMaxFlow.Text)
@@ -211,6 +212,8 @@ Public Class SelreVanWindowTests
         Assert.Equal("3 m/s", Frm.lblDetailVentilationSpeedValue.Text)
         Dim flow As Single = ClsPELMEVAN.CalculateFlow(3, ClsPELMEVAN.CalculateBrutoSectionCircular(CSng(row("Diameter"))))
         Assert.Equal(Math.Round(flow, 0) & " m³/h", Frm.lblDetailFlowValue.Text)
+        Dim power As Single = CSng(CSng(row("AcParA")) * Math.Log(3) + CSng(row("AcParB")) - 10 * Math.Log10(CSng(row("Dhydr")) / CSng(row("AcParC"))))
+        Assert.Equal(Math.Round(power, 2) & " dB(A)", Frm.lblDetailAcousticPowerValue.Text)
     End Sub
 
     <Fact>
@@ -313,6 +316,12 @@ Public Class SelreVanWindowTests
         Return pages
     End Function
 
+    ''' <summary>The newest job that CUPS has had (lpstat lists job N of the printer as PDF-N).</summary>
+    Private Shared Function LastPrintJob() As Integer
+        Dim lpstat As Process = Process.Start(New ProcessStartInfo("lpstat", "-W all -o") With {.UseShellExecute = False, .RedirectStandardOutput = True})
+        Return lpstat.StandardOutput.ReadToEnd().Split({vbLf}, StringSplitOptions.RemoveEmptyEntries).Select(Function(l) CInt(l.Split(" "c)(0).Split("-"c).Last())).DefaultIfEmpty(0).Max()
+    End Function
+
     Private Shared Function Descendants(ByVal AControl As Control) As IEnumerable(Of Control)
         Return AControl.Controls.Cast(Of Control)().SelectMany(Function(c) {c}.Concat(Descendants(c)))
     End Function
@@ -350,12 +359,16 @@ Public Class SelreVanWindowTests
     End Sub
 
     <Fact>
-    Public Sub PrintProducesThePage()
+    Public Sub PrintProducesThePageAlsoAfterAPreview()
+        ' The preview sends nothing to the printer; the print after it sends one job.
+        Dim iLastJob As Integer = LastPrintJob()
+        FormsTests.Later(Sub() Frm.PrintPreviewDialog1.Close(), 500)
+        Frm.mnuPrintPreview.PerformClick()
+        Assert.Equal(iLastJob, LastPrintJob())
         Dim pages As List(Of Printing.PrintPageEventArgs) = WatchPages()
-        Dim dtEnd As Date = Now.AddMilliseconds(500)
-        SelreVanProgram.WaitFor(Function() Now > dtEnd)
         Frm.btnPrint.PerformClick()
         Assert.Single(pages)
+        Assert.Equal(iLastJob + 1, LastPrintJob())
     End Sub
 
 End Class
