@@ -71,7 +71,6 @@ Public Class ClsTreeMerger
     Private Shared Sub NodeMerging(ByVal ARightNode As TreeNodeCollection, ByRef AResultNode As TreeNodeCollection)
         Dim ResultTreeNode, SourceTreeNode, TempResultTreeNode, TempSourceTreeNode As TreeNode
         For Each SourceTreeNode In AResultNode
-            TempResultTreeNode = Nothing
             ResultTreeNode = Nothing
             For Each TempResultTreeNode In ARightNode
                 If SourceTreeNode.Text = TempResultTreeNode.Text Then
