@@ -53,6 +53,9 @@ Public Class StandardTests
 
     <Fact>
     Public Sub ProcessesAreDescribedFoundAgainAndKilled()
+        ' Xvfb compiles its keymap in a short-lived xkbcomp when this process first opens a window;
+        ' InfoOnProcess and KillProcess read every process and fail on one that ends meanwhile.
+        SelreVanProgram.WaitFor(Function() Process.GetProcessesByName("xkbcomp").Length = 0)
         Dim sName As String = Guid.NewGuid().ToString()
         Assert.False(ClsPrevInstance.FirstInstanceAlreadyStarted(sName))
         Assert.True(ClsPrevInstance.FirstInstanceAlreadyStarted(sName))
