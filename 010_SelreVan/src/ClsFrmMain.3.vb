@@ -234,9 +234,9 @@ Partial Public Class ClsFrmMain
             ' this call.
             CtrlForm.UpdateInterface(Me.cboxTypeSelection.SelectedValue, Me.cboxTypeSelection.Text)
         End If
-        Me.cboxLanguages.DataSource = CtrlForm.CtrlApplication.GetTranslations()
         Me.cboxLanguages.DisplayMember = "Name"
         Me.cboxLanguages.ValueMember = "Name"
+        Me.cboxLanguages.DataSource = CtrlForm.CtrlApplication.GetTranslations()
 
         Try
             'Set the Damper type

@@ -128,6 +128,12 @@ Public Class SelreVanStartTests
         Assert.Equal(1, app.Window.cboxLanguages.SelectedIndex)
         Assert.Equal(40, app.Window.Left)
         Assert.Equal(app.Window.cboxTypeSelection.Text, app.Window.lblTypeBig.Text)
+        app.Window.cboxTypeSelection.SelectedIndex = 0
+        app.Window.cboxLanguages.SelectedIndex = 0
+        app.Stop()
+        app = SelreVanProgram.Start(sConfig)
+        Assert.Equal("English", app.Window.cboxLanguages.Text)
+        Assert.Equal("Sizes", app.Window.navGrpSizes.Caption)
         app.Stop()
     End Sub
 
@@ -190,13 +196,16 @@ Public Class SelreVanWindowTests
 
     <Fact>
     Public Sub LanguageSelectionTranslatesTheLabels()
+        App.SelectType(ClsPELMEVAN.FileType.CircularFireDamper)
         Frm.cboxLanguages.Text = "Nederlands"
         Application.DoEvents()
         Assert.Equal("Max. debiet", Frm.lblMaxFlow.Text)
+        Assert.Equal("Snelheid Klep", Frm.navGrpAirSpeed.Caption)
         Assert.Equal("Andere mogelijkheden", CType(GetType(ClsFrmMain).GetField("reportDamperData", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(Frm), ReportDamperInfo).OtherPossibilitiesTranslation)
         Frm.cboxLanguages.Text = "English"
         Application.DoEvents()
         Assert.Equal("Max. flow", Frm.lblMaxFlow.Text)
+        Assert.Equal("Speed Damper", Frm.navGrpAirSpeed.Caption)
     End Sub
 
     <Fact>
