@@ -1,5 +1,6 @@
-Imports BELNONEX.Standard
+﻿Imports BELNONEX.Standard
 Imports BELNONEX.Standard.Forms
+Imports System.Security.Principal
 Public Class ClsFrmAbout
 
     Private Const SAdministrator As String = "admin"
@@ -60,8 +61,13 @@ Public Class ClsFrmAbout
         ' so the Substring call below never overruns.
         FsPassword = FsPassword & e.KeyChar
         If FsPassword = SAdministrator Then
-            Dim _frmSystem As New ClsFrmSystem
-            _frmSystem.ShowDialog()
+            ' The keyword is no secret: the system form opens only for a member of the
+            ' administrators group, and is disposed when it closes.
+            If New WindowsPrincipal(WindowsIdentity.GetCurrent()).IsInRole(WindowsBuiltInRole.Administrator) Then
+                Using _frmSystem As New ClsFrmSystem
+                    _frmSystem.ShowDialog()
+                End Using
+            End If
             FsPassword = ""
         ElseIf FsPassword <> SAdministrator.Substring(0, FsPassword.Length) Then
             FsPassword = ""
