@@ -15,7 +15,7 @@ Public Class ClsFrmMessageBox
     ''' </summary>
     Private Const IpnlSmallHeight As Integer = 100
     'detail panel details
-    Private Const iDetailPanelStartLocationx As Integer = 16
+    Private Const iDetailPanelStartLocationx As Integer = 8
     Private Const iDetailPanelStartLocationy As Integer = 104
     ''' <summary>
     ''' Pixel height of one text line, used by Adjust for both the label and the panels.
@@ -203,7 +203,7 @@ Public Class ClsFrmMessageBox
                 Lcform.pbIcon.Image = Nothing
                 Lcform.pbIcon.Visible = False
                 ' With no icon, the message moves left into the icon's place.
-                Lcform.lblMessage.Left = iDetailPanelStartLocationx
+                Lcform.lblMessage.Left = Lcform.pbIcon.Left
             Case MessageBoxIcon.Information
                 Lcform.pbIcon.Image = System.Drawing.SystemIcons.Asterisk.ToBitmap
                 Lcform.pbIcon.Visible = True
@@ -223,7 +223,7 @@ Public Class ClsFrmMessageBox
                 Lcform.lblMessage.Left = 64
         End Select
         'Test sizes
-        ClsFrmMessageBox.Adjust(Lcform.pnlDetail, Lcform.tbxDetails.GetLineFromCharIndex(Integer.MaxValue))
+        ClsFrmMessageBox.Adjust(Lcform.pnlDetail, Lcform.tbxDetails.GetLineFromCharIndex(Integer.MaxValue) + 1)
         ClsFrmMessageBox.SetSizes(Lcform)
         'show and dispose
         Lcform.ShowDialog()

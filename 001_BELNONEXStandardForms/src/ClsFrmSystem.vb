@@ -537,7 +537,7 @@ Partial Public Class ClsFrmSystem
             ' to them.
             ANodes.Clear()
             Dim lwObjects As ManagementObjectCollection = lwSearch.Get()
-            For Each lwObject In lwSearch.Get()
+            For Each lwObject In lwObjects
                 ' An instance whose Name is null is labelled by its 1-based position instead, so
                 ' one class may show a mix of names and numbers.
                 If Not IsNothing(lwObject.Item("Name")) Then
@@ -561,7 +561,10 @@ Partial Public Class ClsFrmSystem
                 Next
 
                 liCounter += 1
+                lwObject.Dispose()
             Next
+            lwObjects.Dispose()
+            lwSearch.Dispose()
             ' A counter still at 1 means the loop body never ran: the class returned no instances.
             If liCounter = 1 Then
                 ANodes.Add("(no objects found)")
@@ -640,9 +643,9 @@ Partial Public Class ClsFrmSystem
         ' Holds the path of the system information tool, read from HKLM\SOFTWARE\Microsoft\Shared
         ' Tools\MSINFO, value "Path".
         Dim lsApplication As String
-        ' GetValue returns the default "" when the Path value is absent, and Convert.ToString
-        ' keeps it as an empty string.
-        lsApplication = System.Convert.ToString(Registry.LocalMachine.OpenSubKey("SOFTWARE").OpenSubKey("Microsoft").OpenSubKey("Shared Tools").OpenSubKey("MSINFO").GetValue("Path", ""))
+        ' GetValue returns the default "" when the Path value is absent and Nothing when the key
+        ' is absent; Convert.ToString makes both an empty string.
+        lsApplication = System.Convert.ToString(Registry.GetValue(Registry.LocalMachine.Name & "\SOFTWARE\Microsoft\Shared Tools\MSINFO", "Path", ""))
         ' File.Exists is false for an empty or nonexistent path. A missing registry value
         ' therefore ends in the error message, for example "Could not start ''".
         If System.IO.File.Exists(lsApplication) Then
@@ -691,11 +694,11 @@ Partial Public Class ClsFrmSystem
                 FsLastFile = dlgSaveFile.FileName
                 ' With only a path, this constructor overwrites an existing file instead of
                 ' appending, and writes UTF-8.
-                Dim lwWriter As New System.IO.StreamWriter(dlgSaveFile.FileName)
-                SaveNodes(lwWriter, tvwWMI.SelectedNode.Nodes, 0)
-                ' Close flushes the buffered lines to the file. Until it runs, the file may hold
-                ' only part of the output.
-                lwWriter.Close()
+                Using lwWriter As New System.IO.StreamWriter(dlgSaveFile.FileName)
+                    SaveNodes(lwWriter, tvwWMI.SelectedNode.Nodes, 0)
+                    ' End Using closes the file, also after a write error, and flushes the
+                    ' buffered lines. Until it runs, the file may hold only part of the output.
+                End Using
             End If
         End If
     End Sub
@@ -722,15 +725,15 @@ Partial Public Class ClsFrmSystem
         If (dlgSaveFile.ShowDialog() = DialogResult.OK) Then
             FsLastFile = dlgSaveFile.FileName
 
-            Dim lwWriter As New System.IO.StreamWriter(dlgSaveFile.FileName)
-            Dim lwItem As ListViewItem
-            For Each lwItem In lvwSystem.Items
-                ' Writes one "Name = Value" line per row, for example "MonitorCount = 2". This
-                ' relies on every row having exactly one subitem, as InitSystemInfo builds them. A
-                ' row without one would throw here, leaving the file partly written.
-                lwWriter.WriteLine(lwItem.SubItems(0).Text & " = " & lwItem.SubItems(1).Text)
-            Next
-            lwWriter.Close()
+            Using lwWriter As New System.IO.StreamWriter(dlgSaveFile.FileName)
+                Dim lwItem As ListViewItem
+                For Each lwItem In lvwSystem.Items
+                    ' Writes one "Name = Value" line per row, for example "MonitorCount = 2". This
+                    ' relies on every row having exactly one subitem, as InitSystemInfo builds them. A
+                    ' row without one would throw here, leaving the file partly written.
+                    lwWriter.WriteLine(lwItem.SubItems(0).Text & " = " & lwItem.SubItems(1).Text)
+                Next
+            End Using
         End If
     End Sub
 #End Region

@@ -12,6 +12,8 @@ Public Class ClsSplashScreen
   Protected Shared FbHide As Boolean = False
   Protected Shared FbTimerElapsed As Boolean = False
   Protected Shared WithEvents FtimDelay As System.Timers.Timer
+  ''' <summary>Guards the two flags, which Hide, a click and the timer's pool thread read and set.</summary>
+  Protected Shared ReadOnly FoFlagLock As New Object
 
   Private Fcompany As EnumCompany
 
@@ -46,14 +48,14 @@ Public Class ClsSplashScreen
 
       FfrmSplashScreen.ProgressText = AsProgressText
 
+      ' Resets the flags before showing, so a Hide from an earlier run cannot close this form
+      ' early, not even on a click while DoEvents runs.
+      FbHide = False
+      FbTimerElapsed = False
+
       FfrmSplashScreen.Show()
       ' Lets the form paint before startup work blocks the UI thread.
       Application.DoEvents()
-
-      ' Resets the flags after showing, so a Hide from an earlier run cannot close this form
-      ' early.
-      FbHide = False
-      FbTimerElapsed = False
 
 
       ' The delay is in seconds. For example, 3 gives 3001 ms. The extra millisecond keeps the
@@ -82,11 +84,11 @@ Public Class ClsSplashScreen
 
       FfrmSplashScreen.ProgressText = AsProgressText
 
-      FfrmSplashScreen.Show()
-      Application.DoEvents()
-
       FbHide = False
       FbTimerElapsed = False
+
+      FfrmSplashScreen.Show()
+      Application.DoEvents()
 
 
       FtimDelay = New System.Timers.Timer((AiMinimumDelay * 1000) + 1)
@@ -107,21 +109,31 @@ Public Class ClsSplashScreen
   ''' form.
   ''' </summary>
   Public Sub IHide() Implements ISplashScreen.Hide
-    FbHide = True
-    If FbTimerElapsed Then
-      HideForm()
-    End If
+    SyncLock FoFlagLock
+      FbHide = True
+      If FbTimerElapsed Then
+        HideForm()
+      End If
+    End SyncLock
   End Sub
 
 
   Public Shared Sub Hide()
-    FbHide = True
-    If FbTimerElapsed Then
-      HideForm()
-    End If
+    SyncLock FoFlagLock
+      FbHide = True
+      If FbTimerElapsed Then
+        HideForm()
+      End If
+    End SyncLock
   End Sub
 
+  ''' <summary>
+  ''' Called under FoFlagLock. Clearing both flags makes it close the form once: a second Hide or
+  ''' a later click starts no second thread on the closed form.
+  ''' </summary>
   Protected Shared Sub HideForm()
+    FbHide = False
+    FbTimerElapsed = False
     Dim loThread As New System.Threading.Thread(AddressOf Closeform)
     loThread.Start()
 
@@ -136,11 +148,13 @@ Public Class ClsSplashScreen
     FtimDelay.Dispose()
     FtimDelay = Nothing
 
-    If FbHide Then
-      HideForm()
-    Else
-      FbTimerElapsed = True
-    End If
+    SyncLock FoFlagLock
+      If FbHide Then
+        HideForm()
+      Else
+        FbTimerElapsed = True
+      End If
+    End SyncLock
   End Sub
 
 
@@ -203,9 +217,11 @@ Public Class ClsSplashScreen
   ''' A click skips the remaining delay, but only once Hide has been requested.
   ''' </summary>
   Protected Shared Sub SplashClicked(ByVal sender As Object, ByVal e As System.EventArgs)
-    If FbHide Then
-      HideForm()
-    End If
+    SyncLock FoFlagLock
+      If FbHide Then
+        HideForm()
+      End If
+    End SyncLock
 
   End Sub
 

@@ -172,8 +172,9 @@ Public Class frmScreensaver
             End If
         Loop
 
-        ' close this screen out
+        ' close this screen out, with the cursor shown again
         bIsActive = False
+        Cursor.Show()
         Call Me.Close()
 
     End Sub

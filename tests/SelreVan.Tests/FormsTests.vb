@@ -127,6 +127,14 @@ Public Class FormsTests
             Dim classes As TreeNode = frm.Fill()
             Assert.Equal(Environment.MachineName, frm.lvwSystem.Items.Cast(Of ListViewItem)().Single(Function(i) i.Text = "ComputerName").SubItems(1).Text)
             Assert.NotEmpty(classes.Nodes)
+            Dim sCaption As String = Nothing
+            Later(Sub()
+                      Dim box As Form = Application.OpenForms.Cast(Of Form)().First(Function(f) f.GetType().Name = "MessageBoxForm")
+                      sCaption = box.Text
+                      box.Close()
+                  End Sub)
+            frm.miMSInfo.PerformClick()
+            Assert.Equal("Error", sCaption)
         End Using
     End Sub
 
