@@ -16,7 +16,7 @@ Public Class ClsFrameworkRefBase
 	Private Const Standard_CommandLineFName 		= "belnonex.standard.commandline.dll"
 	Private Const Standard_ControllerFName 			= "belnonex.standard.controller.dll"
 	Private Const Standard_ControllerExFName		= "belnonex.standard.controllerex.dll"
-	Private Const Standard_ControlsFName 			= "belnonex.standard.Controls.dll"
+	Private Const Standard_ControlsFName 			= "belnonex.standard.controls.dll"
 	Private Const Standard_CrystalReportsFName		= "belnonex.standard.crystalreports.dll"
 	Private Const Standard_DatabaseFName 			= "belnonex.standard.database.dll"
 	Private Const Standard_DataTreeFName 			= "belnonex.standard.datatree.dll"
@@ -37,7 +37,7 @@ Public Class ClsFrameworkRefBase
 	Private Const Standard_ThreadingFName 			= "belnonex.standard.threading.dll"
 	Private Const Standard_TwinCAT_IOFName 			= "belnonex.standard.twincat_io.dll"
 	Private Const Standard_TwinCAT_IO_210FName 		= "belnonex.standard.twincat_io_210.dll"
-	Private Const Standard_TypedlistFName 			= "BELNONEX.Standard.TypedList.dll"
+	Private Const Standard_TypedlistFName 			= "belnonex.standard.typedlist.dll"
 	Private Const Standard_XmlFName 				= "belnonex.standard.xml.dll"
 #End Region
 
@@ -103,7 +103,7 @@ Public Class ClsFrameworkRefBase
             'If File exists => not unloaded
             If IO.File.Exists(AModule.FileName) AndAlso _
                     (AModule.FileVersionInfo.CompanyName = "Contoso Industrial" And _
-                    Not AModule.FileVersionInfo.FileName.EndsWith(".exe")) Then
+                    Not AModule.FileVersionInfo.FileName.ToLower.EndsWith(".exe")) Then
 
                 ' The match uses the file name only, so copies of one library loaded from two
                 ' folders are both checked against the same expected version.
@@ -249,6 +249,7 @@ Public Class ClsFrameworkRefBase
         AppendInfo(lsbInfo, Standard_OptionsFName, Standard_Options)
         AppendInfo(lsbInfo, Standard_PingFName, Standard_Ping)
 		AppendInfo(lsbInfo, Standard_PropertyGridFName, Standard_PropertyGrid)
+        AppendInfo(lsbInfo, Standard_ReportingFName, Standard_Reporting)
         AppendInfo(lsbInfo, Standard_SecurityFName, Standard_Security)
 		AppendInfo(lsbInfo, Standard_StringParserFName, Standard_StringParser)
 		AppendInfo(lsbInfo, Standard_ThreadingFName, Standard_Threading)

@@ -10,17 +10,18 @@ Public Class ClsMemoryStatus
     ' MEMORYSTATUS structure.
     Private Structure MEMORYSTATUS
         ''' <summary>
-        ''' Field order and the 4-byte Integer sizes follow the MEMORYSTATUS layout that the API
-        ''' fills by reference. Reordering or widening one field shifts every value after it.
+        ''' Field order and sizes follow the MEMORYSTATUS layout that the API fills by reference:
+        ''' two 4-byte DWORDs, then pointer-sized SIZE_T fields (8 bytes in a 64-bit process).
+        ''' Reordering or resizing one field shifts every value after it.
         ''' </summary>
         Public dwLength As Integer
         Public dwMemoryLoad As Integer
-        Public dwTotalPhys As Integer
-        Public dwAvailPhys As Integer
-        Public dwTotalPageFile As Integer
-        Public dwAvailPageFile As Integer
-        Public dwTotalVirtual As Integer
-        Public dwAvailVirtual As Integer
+        Public dwTotalPhys As UIntPtr
+        Public dwAvailPhys As UIntPtr
+        Public dwTotalPageFile As UIntPtr
+        Public dwAvailPageFile As UIntPtr
+        Public dwTotalVirtual As UIntPtr
+        Public dwAvailVirtual As UIntPtr
     End Structure
     Private Shared m_ms As MEMORYSTATUS
     Private Declare Sub GlobalMemoryStatus Lib "kernel32.dll" Alias "GlobalMemoryStatus" (ByRef lpBuffer As MEMORYSTATUS)
@@ -89,39 +90,39 @@ Public Class ClsMemoryStatus
         End Get
     End Property
 
-    Public Shared ReadOnly Property TotalPhysical() As Integer
+    Public Shared ReadOnly Property TotalPhysical() As Long
         Get
-            Return m_ms.dwTotalPhys
+            Return m_ms.dwTotalPhys.ToUInt64
         End Get
     End Property
 
-    Public Shared ReadOnly Property AvaliablePhysical() As Integer
+    Public Shared ReadOnly Property AvaliablePhysical() As Long
         Get
-            Return m_ms.dwAvailPhys
+            Return m_ms.dwAvailPhys.ToUInt64
         End Get
     End Property
 
-    Public Shared ReadOnly Property TotalPageFile() As Integer
+    Public Shared ReadOnly Property TotalPageFile() As Long
         Get
-            Return m_ms.dwTotalPageFile
+            Return m_ms.dwTotalPageFile.ToUInt64
         End Get
     End Property
 
-    Public Shared ReadOnly Property AvailablePageFile() As Integer
+    Public Shared ReadOnly Property AvailablePageFile() As Long
         Get
-            Return m_ms.dwAvailPageFile
+            Return m_ms.dwAvailPageFile.ToUInt64
         End Get
     End Property
 
-    Public Shared ReadOnly Property TotalVirtual() As Integer
+    Public Shared ReadOnly Property TotalVirtual() As Long
         Get
-            Return m_ms.dwTotalVirtual
+            Return m_ms.dwTotalVirtual.ToUInt64
         End Get
     End Property
 
-    Public Shared ReadOnly Property AvailableVirtual() As Integer
+    Public Shared ReadOnly Property AvailableVirtual() As Long
         Get
-            Return m_ms.dwAvailVirtual
+            Return m_ms.dwAvailVirtual.ToUInt64
         End Get
     End Property
 #End Region

@@ -92,9 +92,13 @@ Public Class ClsProcessInfo
 		InfoOnProcess = ""
 
 		For Each AProcess As Process In arrProcesses
-			If UCase(AProcess.ProcessName) = UCase(AsProcessName) Then
-				InfoOnProcess = InfoOnProcess(AProcess)
-			End If
+			' A process that has exited since the list was taken has no name any more.
+			Try
+				If UCase(AProcess.ProcessName) = UCase(AsProcessName) Then
+					InfoOnProcess = InfoOnProcess(AProcess)
+				End If
+			Catch ex As InvalidOperationException
+			End Try
 		Next 
     End Function
 
@@ -111,10 +115,13 @@ Public Class ClsProcessInfo
 
         For Each AProcess As Process In arrProcesses
             For Each sProcess In AsProcessNames
-                If UCase(AProcess.ProcessName) = UCase(sProcess) Then
-                    If InfoOnProcesses <> "" Then InfoOnProcesses += ControlChars.NewLine
-                    InfoOnProcesses += InfoOnProcess(AProcess)
-                End If
+                Try
+                    If UCase(AProcess.ProcessName) = UCase(sProcess) Then
+                        If InfoOnProcesses <> "" Then InfoOnProcesses += ControlChars.NewLine
+                        InfoOnProcesses += InfoOnProcess(AProcess)
+                    End If
+                Catch ex As InvalidOperationException
+                End Try
             Next
         Next 
     End Function
@@ -133,30 +140,34 @@ Public Class ClsProcessInfo
 #Region "private Shared Functions"
 	''' <summary>
 	''' Sizes are divided by 1024 with "/", which gives KB as a Double in the current culture, e.g.
-	''' 10500 bytes gives "10.25390625". The column order must match Header, and Idle returns an
-	''' empty string.
+	''' 10500 bytes gives "10.25390625". The column order must match Header. Idle, a process whose
+	''' times are denied to this user and one that has exited meanwhile return an empty string.
 	''' </summary>
 	Private	Shared Function InfoOnProcess(AsProcess As Process) As String
 		Dim sLine	As String
 		
         InfoOnProcess = ""
-        If AsProcess.ProcessName.ToUpper <> "IDLE" Then
-			sLine = AsProcess.ProcessName  & vbTab & _
-			(AsProcess.NonpagedSystemMemorySize64 / 1024).ToString & vbTab & _
-			(AsProcess.PagedMemorySize64 / 1024).ToString & vbTab & _
-			(AsProcess.PagedSystemMemorySize64 / 1024).ToString & vbTab & _
-			(AsProcess.PeakPagedMemorySize64 / 1024).ToString & vbTab & _
-			(AsProcess.PeakVirtualMemorySize64 / 1024).ToString & vbTab & _
-			(AsProcess.PrivateMemorySize64 / 1024).ToString & vbTab & _
-			AsProcess.PrivilegedProcessorTime.ToString & vbTab & _
-			AsProcess.Responding.ToString & vbTab & _
-			AsProcess.Threads.Count & vbTab & _
-			AsProcess.TotalProcessorTime.ToString & vbTab & _
-			AsProcess.UserProcessorTime.ToString & vbTab & _
-			(AsProcess.VirtualMemorySize64 / 1024).ToString & vbTab & _
-			AsProcess.HandleCount.ToString
-			InfoOnProcess = sLine
-        End If
+        Try
+            If AsProcess.ProcessName.ToUpper <> "IDLE" Then
+				sLine = AsProcess.ProcessName  & vbTab & _
+				(AsProcess.NonpagedSystemMemorySize64 / 1024).ToString & vbTab & _
+				(AsProcess.PagedMemorySize64 / 1024).ToString & vbTab & _
+				(AsProcess.PagedSystemMemorySize64 / 1024).ToString & vbTab & _
+				(AsProcess.PeakPagedMemorySize64 / 1024).ToString & vbTab & _
+				(AsProcess.PeakVirtualMemorySize64 / 1024).ToString & vbTab & _
+				(AsProcess.PrivateMemorySize64 / 1024).ToString & vbTab & _
+				AsProcess.PrivilegedProcessorTime.ToString & vbTab & _
+				AsProcess.Responding.ToString & vbTab & _
+				AsProcess.Threads.Count & vbTab & _
+				AsProcess.TotalProcessorTime.ToString & vbTab & _
+				AsProcess.UserProcessorTime.ToString & vbTab & _
+				(AsProcess.VirtualMemorySize64 / 1024).ToString & vbTab & _
+				AsProcess.HandleCount.ToString
+				InfoOnProcess = sLine
+            End If
+        Catch ex As System.ComponentModel.Win32Exception
+        Catch ex As InvalidOperationException
+        End Try
     End Function
 
     ''' <summary>

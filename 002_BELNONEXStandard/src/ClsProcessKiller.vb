@@ -4,17 +4,23 @@ Public Class ClsProcessKiller
 
 	''' <summary>
 	''' Returns the main module file name, e.g. "notepad.exe", instead of ProcessName, "notepad".
-	''' System and Idle keep ProcessName.
+	''' System and Idle keep ProcessName, and so does a process whose modules deny access. A process
+	''' that has exited since the list was taken gives "" and matches no name.
 	''' </summary>
 	Private Shared Function GetProcessName(ByVal p As Process) As String
-		Dim ModuleName As String = p.ProcessName
+		Dim ModuleName As String = ""
 		' In windows xp the "system" and "idle" process do not have Modules (you'll get a access denied exception)
 
-		If ModuleName.ToUpper() <> "SYSTEM" AndAlso ModuleName.ToUpper() <> "IDLE" Then
-			If p.MainModule IsNot Nothing Then
-				ModuleName = p.MainModule.ModuleName
+		Try
+			ModuleName = p.ProcessName
+			If ModuleName.ToUpper() <> "SYSTEM" AndAlso ModuleName.ToUpper() <> "IDLE" Then
+				If p.MainModule IsNot Nothing Then
+					ModuleName = p.MainModule.ModuleName
+				End If
 			End If
-		End If
+		Catch ex As System.ComponentModel.Win32Exception
+		Catch ex As InvalidOperationException
+		End Try
 
 		Return ModuleName
 	End Function

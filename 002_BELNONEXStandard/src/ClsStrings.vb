@@ -11,26 +11,28 @@ Public Class ClsStrings
     End Enum
 
     ''' <summary>
-    ''' AsText is ByRef. When AiMaxLineLength is above zero, line breaks are inserted into the
-    ''' caller's string at wrap points. Zero or less only counts existing CRLFs. The count starts at
-    ''' 1, so empty text is one line.
+    ''' AsText is ByRef. When AiMaxLineLength is above zero, a line break is inserted into the
+    ''' caller's string before each character that would pass that length: "abcdef" with 3 gives
+    ''' "abc", "def". Line breaks are not counted as characters. Zero or less only counts existing
+    ''' CRLFs. The count starts at 1, so empty text is one line.
     ''' </summary>
     Public Shared Function CountLines(ByRef AsText As String, ByVal AiMaxLineLength As Integer) As Integer
         Dim i, iColumn, iLines As Integer
         iLines = 1
         iColumn = 0
         i = 0
-        ' Stops one character early because each test reads two characters for CRLF.
-        Do While i < AsText.Length - 1
+        ' Mid reads the CRLF test's two characters without passing the end of the text. A CR sets
+        ' the column to -1, so with its LF the next line starts at column 0.
+        Do While i < AsText.Length
             iColumn += 1
-            If AsText.Substring(i, 2) = vbCrLf Then
+            If Mid(AsText, i + 1, 2) = vbCrLf Then
                 iLines += 1
-                iColumn = 0
+                iColumn = -1
             End If
-            If (AiMaxLineLength > 0) AndAlso (iColumn = AiMaxLineLength) Then
+            If (AiMaxLineLength > 0) AndAlso (iColumn > AiMaxLineLength) Then
                 AsText = AsText.Insert(i, vbCrLf)
                 iLines += 1
-                iColumn = 0
+                iColumn = -1
             End If
             i += 1
         Loop

@@ -18,6 +18,9 @@ Public Class StandardTests
     <Fact>
     Public Sub StringsWrapAndSizeAndInputKeysFollowTheNumberRules()
         Assert.Equal(3, ClsStrings.CountLines("a" & vbCrLf & "b" & vbCrLf & "c", 0))
+        Dim sText As String = "abcdefg"
+        Assert.Equal(3, ClsStrings.CountLines(sText, 3))
+        Assert.Equal("abc" & vbCrLf & "def" & vbCrLf & "g", sText)
         Assert.Equal("ab", ClsStrings.PCharToString({"a"c, "b"c, Nothing, "c"c}, 4))
         Assert.Equal("512 B", ClsStrings.PrettyByteSize(512))
         Assert.Equal((1.5).ToString("0.00") & " KB", ClsStrings.PrettyByteSize(1536))
