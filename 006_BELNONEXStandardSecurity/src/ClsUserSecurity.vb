@@ -41,8 +41,11 @@ Public Class ClsUserSecurity
 	 ByVal lpszPassword As String, _
 	 ByVal dwLogonType As Integer, _
 	 ByVal dwLogonProvider As Integer, _
-	 ByRef phToken As Integer _
+	 ByRef phToken As IntPtr _
 	 ) As Boolean : End Function
+	 
+	<DllImport("Kernel32.dll", EntryPoint:="CloseHandle")> _
+	 Protected Shared Function CloseHandle(ByVal hObject As IntPtr) As Boolean : End Function
 	 
 	<DllImport("Kernel32.dll", EntryPoint:="GetLastError")> _
 	 Protected Shared Function GetLastError() As Integer : End Function
@@ -73,7 +76,7 @@ Public Class ClsUserSecurity
 	<System.Security.Permissions.SecurityPermission(SecurityAction.Demand, ControlPrincipal:=True, UnmanagedCode:=True)> _
 	 Public Shared Function GetWindowsIdentity(ByVal UserName As String, ByVal Domain As String, ByVal Password As String) As WindowsIdentity
 
-		Dim liToken As Integer
+		Dim liToken As IntPtr
 		Dim lResult As Boolean
 
 		' A network logon checks the credentials without starting an interactive session. Callers
@@ -84,10 +87,11 @@ Public Class ClsUserSecurity
 			Return Nothing
 		End If
 
-		' The raw token number is wrapped as a handle so that WindowsIdentity can read the account
-		' and group information from it.
-		Dim lAccountToken As New System.IntPtr(liToken)
+		' WindowsIdentity reads the account and group information from the token and keeps a
+		' duplicate of it, so the logon's own handle is closed here.
+		Dim lAccountToken As System.IntPtr = liToken
 		Dim lIdentity As New WindowsIdentity(lAccountToken)
+		CloseHandle(lAccountToken)
 		Return lIdentity
 
 	End Function
