@@ -76,6 +76,7 @@ Public Class ClsLogger
         MyBase.New()
         Me.LogList = New SortedList
         Me.LogPath = "C:\Temp\"
+        Me.LogsToEnable = LogTypeEnum.AllLog
     End Sub
 
     Sub New(ByVal VarLogPath As String)
@@ -111,10 +112,15 @@ Public Class ClsLogger
     Public Sub Write(ByVal msgType As LogTypeEnum, ByVal msgText As String)
         ' The enum name becomes the log name. A combined value such as ErrorLog Or InfoLog yields
         ' "ErrorLog, InfoLog" as the file prefix.
-        Write(msgType.ToString(), Now(), msgText)
+        Write(msgType, Now(), msgText)
     End Sub
 
+    ''' <summary>
+    ''' A message of the four LogsToEnable types is dropped when none of its types is enabled;
+    ''' NORMAL and ESSENTIAL are always written.
+    ''' </summary>
     Public Sub Write(ByVal msgType As LogTypeEnum, ByVal AdTimeStamp As DateTime, ByVal msgText As String)
+        If (msgType And LogTypeEnum.AllLog) <> 0 AndAlso (msgType And LogsToEnable) = 0 Then Return
         Write(msgType.ToString, AdTimeStamp, msgText)
     End Sub
 
@@ -125,7 +131,7 @@ Public Class ClsLogger
     Public Sub Write(ByVal msgType As LogTypeEnum, ByVal AdTimeStamp As DateTime, ByVal msgText As String, ByVal LogLevel As LogLevelEnum)
         ' A message passes when its level is at or below LogSize. With LogNothing set, only
         ' LogNothing messages get through.
-        If myLogLevel >= LogLevel Then Write(msgType.ToString, AdTimeStamp, msgText)
+        If myLogLevel >= LogLevel Then Write(msgType, AdTimeStamp, msgText)
     End Sub
 
 
@@ -189,8 +195,10 @@ Public Class ClsLogger
                 ' Opened in append mode, so repeated writes on the same day add to one file. Month
                 ' and day are not zero-padded, so month 3 day 5 ends in "_3_5.txt".
                 objLogFile = New IO.StreamWriter(sPath & LogName & "_" & Now.Year.ToString & "_" & Now.Month.ToString & "_" & Now.Day.ToString & ".txt", True)
-                objLogFile.WriteLine(objMessageText.ToString)
-                objLogFile.Close()
+                ' End Using closes the file also when the write throws.
+                Using objLogFile
+                    objLogFile.WriteLine(objMessageText.ToString)
+                End Using
                 ' The buffer is cleared only after the file write succeeds. If the write throws,
                 ' the text is kept and retried on the next write or flush.
                 objMessageText.Remove(0, objMessageText.Length)
@@ -208,7 +216,7 @@ Public Class ClsLogger
     ''' <param name="AsMessage"></param>
     ''' <remarks></remarks>
     Public Sub WriteAll(ByVal AdTimeStamp As DateTime, ByVal AsMessage As String)
-        Write(LogTypeEnum.AllLog, AsMessage)
+        Write(LogTypeEnum.AllLog, AdTimeStamp, AsMessage)
     End Sub
 
 #End Region
@@ -237,8 +245,9 @@ Public Class ClsLogger
                 End If
                 If (Not System.IO.Directory.Exists(sPath)) Then System.IO.Directory.CreateDirectory(sPath)
                 objLogFile = New IO.StreamWriter(sPath & sKey & "_" & Now.Year.ToString & "_" & Now.Month.ToString & "_" & Now.Day.ToString & ".txt", True)
-                objLogFile.Write(objMessageText.ToString)
-                objLogFile.Close()
+                Using objLogFile
+                    objLogFile.Write(objMessageText.ToString)
+                End Using
                 objMessageText.Remove(0, objMessageText.Length)
             Catch ex As Exception
             Finally

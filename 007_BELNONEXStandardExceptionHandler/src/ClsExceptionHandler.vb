@@ -156,9 +156,10 @@ Public Class ClsExceptionHandler
             'handle exception handler exception
             HandleExceptionHandlerException(ex, ADJAException, Not (Silent Or DeadSilent))
 
-            ' This returns True even though handling failed, because the failure was already
-            ' reported and HandleEmergency should not run as well.
-            Return True
+            ' True when the failure was shown, or DeadSilent forbids more: HandleEmergency should
+            ' not run as well. With Silent alone nothing was shown, so False lets HandleEmergency
+            ' log the exception.
+            Return Not Silent Or DeadSilent
         End Try
     End Function
 
@@ -192,8 +193,8 @@ Public Class ClsExceptionHandler
         Try
             ' Rethrowing lets the Catch clauses sort by type: a ClsBELNONEXException keeps its own
             ' severity, and any other exception is wrapped as Unknown/General with the original
-            ' passed along.
-            Throw AEventArgs.Exception
+            ' passed along. ExceptionDispatchInfo keeps the original stack trace.
+            System.Runtime.ExceptionServices.ExceptionDispatchInfo.Capture(AEventArgs.Exception).Throw()
         Catch ex As ClsBELNONEXException
             Handle(ex)
         Catch ex As Exception

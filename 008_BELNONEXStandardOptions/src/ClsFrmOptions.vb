@@ -264,22 +264,22 @@ Public Class ClsFrmOptions
 
     Protected Overridable Sub tbxInteger_KeyPress(ByVal sender As Object, ByVal e As KeyPressEventArgs) Handles tbxInteger.KeyPress
         Dim ltbx As TextBox = CType(sender, TextBox)
-        e.Handled = Not ClsInputUtils.IsAllowedForFloat(ltbx.Text, e.KeyChar, ltbx.SelectionStart)
+        e.Handled = Not ClsInputUtils.IsAllowedForInteger(ltbx.Text, e.KeyChar, ltbx.SelectionStart)
         Generaltbx_KeyPress(sender, e)
     End Sub
 
     Protected Overridable Sub btnOk_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnOk.Click
         Dim lsValue As String = GetEditorValue(GetSelectedSetting)
 
-        ' An empty number box is stored as "0". ".5" becomes "0.5" and "3." becomes "3.0",
-        ' whatever the type.
+        ' An empty number box is stored as "0". For a float ".5" becomes "0.5" and "3." becomes
+        ' "3.0"; other texts are stored as typed.
         If lsValue = String.Empty And (GetSelectedSetting.Type = ClsSetting.TType._Integer Or GetSelectedSetting.Type = ClsSetting.TType._Float) Then
             lsValue = "0"
         End If
-        If lsValue.StartsWith(".") Then
+        If GetSelectedSetting.Type = ClsSetting.TType._Float AndAlso lsValue.StartsWith(".") Then
             lsValue = "0" & lsValue
         End If
-        If lsValue.EndsWith(".") Then
+        If GetSelectedSetting.Type = ClsSetting.TType._Float AndAlso lsValue.EndsWith(".") Then
             lsValue &= "0"
         End If
 

@@ -17,10 +17,10 @@ Public Class ClsOptions
     End Sub
 
     Public Sub New(AsConfigFile As String)
-        FbOwner = True
         ' AutoSave is on, so every change made through these settings is written to the file at
-        ' once.
+        ' once. Ownership is set after the Settings setter, which clears it.
         Settings = New ClsSettings(AsConfigFile, True)
+        FbOwner = True
     End Sub
 #End Region
 

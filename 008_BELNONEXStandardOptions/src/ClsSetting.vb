@@ -80,6 +80,8 @@ Public Class ClsSetting
             Return ClsSetting.TType._Folder
         ElseIf AsType = SSelect Then
             Return ClsSetting.TType._Select
+        ElseIf AsType = SNone Then
+            Return ClsSetting.TType.None
         Else
             Throw New ClsBELNONEXArgumentOutOfRange("Type", AsType, String.Format("Argument '{0}' is not a valid AppSetting.TType", AsType))
         End If
@@ -87,9 +89,11 @@ Public Class ClsSetting
 #End Region
 
 #Region "Constructors"
-    '''<summary>Create ClsSetting item with empty fields.</summary>
+    '''<summary>Create ClsSetting item with empty fields; only the keyed constructors ask for a key.</summary>
     Sub New()
-        Me.New(String.Empty, String.Empty, Nothing)
+        FsKey = String.Empty
+        FsValue = String.Empty
+        FbUserEdit = True
     End Sub
 
     Sub New(ByVal AsKey As String, AsValue As String, AParent As ClsSettings)

@@ -37,9 +37,15 @@ Public Class LibraryTests
         Assert.Contains("key=""Extra.Count""", IO.File.ReadAllText(sFile))
         options.Settings.RemoveByKey(options.Items("Extra.Count"))
         Assert.DoesNotContain("Extra.Count", IO.File.ReadAllText(sFile))
+        options.Settings.Add("Extra.Untyped", "x", ClsSetting.TType.None, True)
+        Assert.Equal(ClsSetting.TType.None, options.Items("Extra.Untyped").Type)
+        Assert.Equal("", New ClsSetting().Key)
         Dim tree As New TreeView
         options.GenTreeNodeCollection(tree.Nodes, False)
         Assert.Equal("WindowState", tree.Nodes(0).Nodes(0).Nodes(0).Text)
+        Dim settings As ClsSettings = options.Settings
+        options.Dispose()
+        Assert.True(settings.Disposed)
     End Sub
 
     <Fact>
@@ -59,7 +65,35 @@ Public Class LibraryTests
         Dim text As String = String.Join("", IO.Directory.GetFiles(sPath, "*.txt", IO.SearchOption.AllDirectories).Select(Function(f) IO.File.ReadAllText(f)))
         Assert.Contains("log only", text)
         Assert.Contains("Following exception was not handled:", text)
+        Dim thrown As ClsBELNONEXException = Nothing
+        Try
+            ThrowFromHere()
+        Catch ex As ClsBELNONEXException
+            thrown = ex
+        End Try
+        Dim threadHandler As New ThreadExceptionHandler(logger)
+        threadHandler.Raise(thrown)
+        Assert.Contains(NameOf(ThrowFromHere), threadHandler.Handled.StackTrace)
     End Sub
+
+    Private Shared Sub ThrowFromHere()
+        Throw New ClsBELNONEXException("from here", ClsBELNONEXException.ESeverity.Minor, ClsBELNONEXException.EPurpose.Log)
+    End Sub
+
+    ''' <summary>Hands an exception to the handler as Application.ThreadException does, and keeps what reaches Handle.</summary>
+    Private Class ThreadExceptionHandler
+        Inherits ClsExceptionHandler
+        Public Handled As ClsBELNONEXException
+        Public Sub New(ByVal ALogger As ClsLogger)
+            MyBase.New(ALogger, True, False)
+        End Sub
+        Public Sub Raise(ByVal AException As Exception)
+            OnThreadException(Me, New Threading.ThreadExceptionEventArgs(AException))
+        End Sub
+        Public Overrides Sub Handle(ByVal ADJAException As ClsBELNONEXException)
+            Handled = ADJAException
+        End Sub
+    End Class
 
     Private Class TestApplication
         Inherits ClsCtrlApplicationBase
@@ -108,15 +142,25 @@ Public Class LibraryTests
     <Fact>
     Public Sub OptionsDialogEditsASettingAndWritesItBack()
         Dim sFile As String = TempConfig()
+        Dim sEntered As String = Nothing
+        Dim dot As New KeyPressEventArgs("."c)
         FormsTests.Later(Sub()
                   Dim frm As ClsFrmOptions = Application.OpenForms.OfType(Of ClsFrmOptions)().Single()
                   frm.tvwSettings.SelectedNode = frm.tvwSettings.Nodes(0).Nodes(0).Nodes(0)
                   frm.tbxString.Text = "Minimized"
                   FormsTests.Raise(frm.tbxString, "OnKeyPress", New KeyPressEventArgs(ControlChars.Cr))
+                  sEntered = New ClsOptions(sFile).Items("Forms.Main.WindowState").Value
+                  frm.tbxString.Text = ".Minimized."
+                  FormsTests.Raise(frm.btnOk, "OnClick", EventArgs.Empty)
+                  frm.tbxInteger.Text = "12"
+                  frm.tbxInteger.SelectionStart = 2
+                  FormsTests.Raise(frm.tbxInteger, "OnKeyPress", dot)
                   frm.Close()
               End Sub)
         ClsFrmOptions.Execute(New ClsOptions(sFile))
-        Assert.Equal("Minimized", New ClsOptions(sFile).Items("Forms.Main.WindowState").Value)
+        Assert.Equal("Minimized", sEntered)
+        Assert.Equal(".Minimized.", New ClsOptions(sFile).Items("Forms.Main.WindowState").Value)
+        Assert.True(dot.Handled)
     End Sub
 
     <Fact>
@@ -125,10 +169,13 @@ Public Class LibraryTests
         Dim logger As New ClsLogger(sPath)
         logger.Write(ClsLogger.LogTypeEnum.ErrorLog, "disk full")
         logger.Write("Custom", "own log")
+        logger.LogsToEnable = ClsLogger.LogTypeEnum.ErrorLog
+        logger.Write(ClsLogger.LogTypeEnum.InfoLog, "disabled info")
         logger.Flush()
         Dim files As String() = IO.Directory.GetFiles(sPath, "*.txt", IO.SearchOption.AllDirectories)
         Assert.Contains(files, Function(f) IO.File.ReadAllText(f).Contains("disk full"))
         Assert.Contains(files, Function(f) IO.File.ReadAllText(f).Contains("own log"))
+        Assert.DoesNotContain(files, Function(f) IO.File.ReadAllText(f).Contains("disabled info"))
     End Sub
 
     <Fact>
