@@ -260,18 +260,16 @@ Public Class ClsCtrlApplication
     Public Overrides Sub Deinitialize()
         Try
 
-            ' Any exception is swallowed. If the controller fails to deinitialize,
-            ' MyBase.Deinitialize is skipped, and a startup that failed before the controller
-            ' existed also lands here.
+            ' Any exception is swallowed, such as that of a startup that failed before the
+            ' controller existed. MyBase.Deinitialize runs in the Finally even then.
             FctrlMain.Deinitialize()
             Dim sWhat As String = String.Format("Shutdown of application ""{0}"".", AssemblyInfo.Title)
             Dim dtWhen As DateTime = Now
-            MyBase.Deinitialize()
 
         Catch ex As System.Exception
             'Nothing, we're busy shutting down.
         Finally
-            'Nothing
+            MyBase.Deinitialize()
         End Try
 
     End Sub
@@ -533,20 +531,23 @@ Public Class ClsCtrlApplication
 
         'Force the applicationmodel to reload all XML datafiles for all PELMEVAN data files found ...
         ClsPELMEVAN.DataIsLoading = True
+        Try
 
-        FDataHandling.Initialize()
-        ' Every file found under PELMEVAN.DataFileLocation is read before LoadTypes, so the type list
-        ' reflects all files.
-        For Each sFile As String In FFileHandling.SearchFireDamperDataFiles(Options.Items("PELMEVAN.DataFileLocation").Value)
-            FDataHandling.ReadXMLFile(sFile)
-        Next
-        FDataHandling.LoadTypes()
-        FDataHandling.LoadTranslations(Options.Items("PELMEVAN.TranslationFileLocation").Value)
-        ' The type selection is updated only after types and translations are loaded.
-        FctrlMain.UpdateTypeSelection(FDataHandling.FireDamperTypes)
+            FDataHandling.Initialize()
+            ' Every file found under PELMEVAN.DataFileLocation is read before LoadTypes, so the type list
+            ' reflects all files.
+            For Each sFile As String In FFileHandling.SearchFireDamperDataFiles(Options.Items("PELMEVAN.DataFileLocation").Value)
+                FDataHandling.ReadXMLFile(sFile)
+            Next
+            FDataHandling.LoadTypes()
+            FDataHandling.LoadTranslations(Options.Items("PELMEVAN.TranslationFileLocation").Value)
+            ' The type selection is updated only after types and translations are loaded.
+            FctrlMain.UpdateTypeSelection(FDataHandling.FireDamperTypes)
 
-
-        ClsPELMEVAN.DataIsLoading = False
+        Finally
+            ' Also after a failed reload, so the screens do not wait for data forever.
+            ClsPELMEVAN.DataIsLoading = False
+        End Try
 
 
     End Sub

@@ -85,56 +85,59 @@ Public Class ClsCtrlMain
         ' rebuilt. It is cleared before CalculateResults, so the lookup runs once, on the finished
         ' interface.
         ClsPELMEVAN.InterfaceIsBuilding = True        'Used to prevent updates during building
+        Try
 
-        ' The object's string form must exactly match a FileType member name. Otherwise Enum.Parse
-        ' throws and no state is changed.
-        ClsPELMEVAN.SelectedType = CType([Enum].Parse(GetType(ClsPELMEVAN.FileType), Convert.ToString(SelectedTypeObject)), ClsPELMEVAN.FileType)
-        ClsPELMEVAN.SelectedTypeName = SelectedTypeName
+            ' The object's string form must exactly match a FileType member name. Otherwise Enum.Parse
+            ' throws, the selected type is not changed and the Finally clears the building flag.
+            ClsPELMEVAN.SelectedType = CType([Enum].Parse(GetType(ClsPELMEVAN.FileType), Convert.ToString(SelectedTypeObject)), ClsPELMEVAN.FileType)
+            ClsPELMEVAN.SelectedTypeName = SelectedTypeName
 
-        Select Case ClsPELMEVAN.SelectedType
+            Select Case ClsPELMEVAN.SelectedType
 
-            Case ClsPELMEVAN.FileType.CircularFireDamper
+                Case ClsPELMEVAN.FileType.CircularFireDamper
 
-                CtrlApplication.GetPossibleDiameters(ClsPELMEVAN.SelectedTypeName)
+                    CtrlApplication.GetPossibleDiameters(ClsPELMEVAN.SelectedTypeName)
 
-            Case ClsPELMEVAN.FileType.CircularFireGrill_
+                Case ClsPELMEVAN.FileType.CircularFireGrill_
 
-                CtrlApplication.GetPossibleDiameters(ClsPELMEVAN.SelectedTypeName)
-                ' Grilles and image-only types always switch to InfoByAll. The two plain damper
-                ' types keep whatever lookup mode is already set.
-                ClsPELMEVAN.LookupMode = ClsPELMEVAN.LookupModeEnum.InfoByAll
+                    CtrlApplication.GetPossibleDiameters(ClsPELMEVAN.SelectedTypeName)
+                    ' Grilles and image-only types always switch to InfoByAll. The two plain damper
+                    ' types keep whatever lookup mode is already set.
+                    ClsPELMEVAN.LookupMode = ClsPELMEVAN.LookupModeEnum.InfoByAll
 
 
-            Case ClsPELMEVAN.FileType.RectangularFireDamper
+                Case ClsPELMEVAN.FileType.RectangularFireDamper
 
-                CtrlApplication.GetPossibleWidths(ClsPELMEVAN.SelectedTypeName)
-                ' Heights are loaded for the first width in the list, so the width table must have
-                ' at least one row.
-                UpdateHeights(Convert.ToInt32(ClsPELMEVAN.Widths.Rows(0)("Width")))
+                    CtrlApplication.GetPossibleWidths(ClsPELMEVAN.SelectedTypeName)
+                    ' Heights are loaded for the first width in the list, so the width table must have
+                    ' at least one row.
+                    UpdateHeights(Convert.ToInt32(ClsPELMEVAN.Widths.Rows(0)("Width")))
 
-            Case ClsPELMEVAN.FileType.RectangularFireGrill_
+                Case ClsPELMEVAN.FileType.RectangularFireGrill_
 
-                CtrlApplication.GetPossibleWidths(ClsPELMEVAN.SelectedTypeName)
-                UpdateHeights(Convert.ToInt32(ClsPELMEVAN.Widths.Rows(0)("Width")))
-                ClsPELMEVAN.LookupMode = ClsPELMEVAN.LookupModeEnum.InfoByAll
+                    CtrlApplication.GetPossibleWidths(ClsPELMEVAN.SelectedTypeName)
+                    UpdateHeights(Convert.ToInt32(ClsPELMEVAN.Widths.Rows(0)("Width")))
+                    ClsPELMEVAN.LookupMode = ClsPELMEVAN.LookupModeEnum.InfoByAll
 
-            Case ClsPELMEVAN.FileType.CircularFireDamperOnlyImage
+                Case ClsPELMEVAN.FileType.CircularFireDamperOnlyImage
 
-                CtrlApplication.GetPossibleDiameters(ClsPELMEVAN.SelectedTypeName)
-                ClsPELMEVAN.LookupMode = ClsPELMEVAN.LookupModeEnum.InfoByAll
+                    CtrlApplication.GetPossibleDiameters(ClsPELMEVAN.SelectedTypeName)
+                    ClsPELMEVAN.LookupMode = ClsPELMEVAN.LookupModeEnum.InfoByAll
 
-            Case ClsPELMEVAN.FileType.RectangularFireDamperOnlyImage
+                Case ClsPELMEVAN.FileType.RectangularFireDamperOnlyImage
 
-                CtrlApplication.GetPossibleWidths(ClsPELMEVAN.SelectedTypeName)
-                UpdateHeights(Convert.ToInt32(ClsPELMEVAN.Widths.Rows(0)("Width")))
-                ClsPELMEVAN.LookupMode = ClsPELMEVAN.LookupModeEnum.InfoByAll
+                    CtrlApplication.GetPossibleWidths(ClsPELMEVAN.SelectedTypeName)
+                    UpdateHeights(Convert.ToInt32(ClsPELMEVAN.Widths.Rows(0)("Width")))
+                    ClsPELMEVAN.LookupMode = ClsPELMEVAN.LookupModeEnum.InfoByAll
 
-        End Select
+            End Select
 
-        ' Runs after the size lists are filled and before the form is rebuilt from them.
-        CtrlApplication.GetGeneralSettings(ClsPELMEVAN.SelectedTypeName, ClsPELMEVAN.SelectedType)
-        FForm.UpdateInterface(ClsPELMEVAN.SelectedType)
-        ClsPELMEVAN.InterfaceIsBuilding = False       'Used to prevent updates during building
+            ' Runs after the size lists are filled and before the form is rebuilt from them.
+            CtrlApplication.GetGeneralSettings(ClsPELMEVAN.SelectedTypeName, ClsPELMEVAN.SelectedType)
+            FForm.UpdateInterface(ClsPELMEVAN.SelectedType)
+        Finally
+            ClsPELMEVAN.InterfaceIsBuilding = False       'Used to prevent updates during building
+        End Try
 
         'Show results and do calculations
         CalculateResults()

@@ -46,13 +46,12 @@ Public Class ClsDataHandling
             Dim ldsXml As New XmlDataDocument
             ' The file is opened here only to find its kind; ReadXml below opens it again by path.
             ' Read() moves the reader onto the first node before Load takes it.
-            Dim lConversionReader As XmlTextReader = New XmlTextReader(AsFileLocation)
-            lConversionReader.Read()
+            ' End Using closes the file also when Load throws on a file that is not XML.
+            Using lConversionReader As XmlTextReader = New XmlTextReader(AsFileLocation)
+                lConversionReader.Read()
 
-            ldsXml.Load(lConversionReader)
-
-            lConversionReader.Close()
-            lConversionReader = Nothing
+                ldsXml.Load(lConversionReader)
+            End Using
 
             Dim lFileType As ClsPELMEVAN.FileType = ClsPELMEVAN.FileType.CircularFireDamper
 
@@ -475,6 +474,7 @@ Public Class ClsDataHandling
                 ldatarow.Item("MinSpeed") = lRowFireDamper.MinSpeed
                 ldatarow.Item("MaxSpeed") = lRowFireDamper.MaxSpeed
                 ldatarow.Item("Section") = lNettoSection
+                ldatarow.Item("BrutoSection") = lBrutoSection
 
                 ' The typed Zeta and Dhydr properties throw when the stored value is DBNull. If
                 ' either one is missing, the catch sets both columns to 0, including a Zeta

@@ -301,6 +301,7 @@ Partial Public Class ClsFrmMain
                 lblDetailHeight.Visible = True
                 lblDetailWidth.Visible = True
                 lblDetailWidthValue.Visible = True
+                lblDetailHeightValue.Visible = True
             Case ClsPELMEVAN.FileType.CircularFireDamperOnlyImage
                 pnlDetails.Visible = False
                 lblDetailDiameterValue.Visible = True
@@ -323,6 +324,7 @@ Partial Public Class ClsFrmMain
                 lblDetailHeight.Visible = True
                 lblDetailWidth.Visible = True
                 lblDetailWidthValue.Visible = True
+                lblDetailHeightValue.Visible = True
         End Select
         ' InfoByAll takes the speed from nudDetailSpeed. The other modes use the row's own "Speed"
         ' column. It is converted through Decimal before Single.

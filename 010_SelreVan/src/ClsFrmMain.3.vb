@@ -77,7 +77,10 @@ Partial Public Class ClsFrmMain
 
         Try
             'Set the icon image from the Application.info.directorypath+image folder
+            ' The image it replaces is disposed, so no handle or file lock is kept per change.
+            Dim lOldImage As Image = lblTypeIcon.Image
             lblTypeIcon.Image = Image.FromFile(My.Application.Info.DirectoryPath & "\images\" & ClsPELMEVAN.SelectedTypeName & ".jpg")
+            If Not IsNothing(lOldImage) Then lOldImage.Dispose()
         Catch ex As Exception
             'Fall back to the image list
             lblTypeIcon.ImageList = imgListview

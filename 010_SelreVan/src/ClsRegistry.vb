@@ -34,11 +34,11 @@ Public Class ClsRegistry
         Return RetVal
     End Function
 
-    Public Shared Sub DeleteValue(ByVal AsSectionKey As String)
+    Public Shared Sub DeleteValue(ByVal AsSectionKey As String, ByVal AsvalueKey As String)
         Dim rk As RegistryKey = Registry.LocalMachine.OpenSubKey(AsSectionKey, True)
 
         If Not rk Is Nothing Then
-            rk.DeleteValue(AsSectionKey)
+            rk.DeleteValue(AsvalueKey)
             rk.Close()
         End If
     End Sub

@@ -8,6 +8,8 @@ Public Class ClsSplashScreen
 	Protected Shared FbHide As Boolean = False
 	Protected Shared FbTimerElapsed As Boolean = False
 	Protected Shared WithEvents FtimDelay As System.Timers.Timer
+	''' <summary>Guards the two flags, which Hide, a click and the timer's pool thread read and set.</summary>
+	Protected Shared ReadOnly FoFlagLock As New Object
 	Protected Shared Sub HideForm()
 		Dim LthrThread As New Threading.Thread(New ThreadStart(AddressOf Closeform))
 		LthrThread.Start()
@@ -21,11 +23,13 @@ Public Class ClsSplashScreen
 		FtimDelay.Enabled = False
 		FtimDelay.Dispose()
 		FtimDelay = Nothing
-		If FbHide Then
-			HideForm()
-		Else
-			FbTimerElapsed = True
-		End If
+		SyncLock FoFlagLock
+			If FbHide Then
+				HideForm()
+			Else
+				FbTimerElapsed = True
+			End If
+		End SyncLock
 	End Sub
 	Private Shared Sub Closeform()
 		Try
@@ -52,11 +56,11 @@ Public Class ClsSplashScreen
 			FfrmSplashScreen = New ClsFrmSplashScreen()
 			AddHandler FfrmSplashScreen.Click, AddressOf SplashClicked
 			FfrmSplashScreen.ProgressText = AsProgressText
+			FbHide = False
+			FbTimerElapsed = False
 			FfrmSplashScreen.Show()
 			' Lets the form paint before the caller's startup work keeps the UI thread busy.
 			Application.DoEvents()
-			FbHide = False
-			FbTimerElapsed = False
 			' Timer interval is in milliseconds: a delay of 2 gives 2001 ms, and the extra 1 keeps
 			' it above zero when the delay is 0, which the timer requires.
 			FtimDelay = New System.Timers.Timer(AiMinimumDelay * 1000 + 1)
@@ -73,10 +77,10 @@ Public Class ClsSplashScreen
 			FfrmSplashScreen = New ClsFrmSplashScreen()
 			AddHandler FfrmSplashScreen.Click, AddressOf SplashClicked
 			FfrmSplashScreen.ProgressText = AsProgressText
-			FfrmSplashScreen.Show()
-			Application.DoEvents()
 			FbHide = False
 			FbTimerElapsed = False
+			FfrmSplashScreen.Show()
+			Application.DoEvents()
 			FtimDelay = New System.Timers.Timer(AiMinimumDelay * 1000 + 1)
 			AddHandler FtimDelay.Elapsed, AddressOf TimerTick
 			FtimDelay.Enabled = True
@@ -85,16 +89,20 @@ Public Class ClsSplashScreen
 		End If
 	End Sub
 	Public Sub IHide()
-		FbHide = True
-		If FbTimerElapsed Then
-			HideForm()
-		End If
+		SyncLock FoFlagLock
+			FbHide = True
+			If FbTimerElapsed Then
+				HideForm()
+			End If
+		End SyncLock
 	End Sub
 	Public Shared Sub Hide()
-		FbHide = True
-		If FbTimerElapsed Then
-			HideForm()
-		End If
+		SyncLock FoFlagLock
+			FbHide = True
+			If FbTimerElapsed Then
+				HideForm()
+			End If
+		End SyncLock
 	End Sub
    
 	Public Property IText() As String

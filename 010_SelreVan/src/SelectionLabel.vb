@@ -46,7 +46,9 @@ Public Class SelectionLabel
         End Using
     End Sub
     Private Sub PaintText(ByVal pe As PaintEventArgs)
-        pe.Graphics.DrawString(InfoText.ToString(), Font, New SolidBrush(ForeColor), 2, 2)
+        Using textBrush As New SolidBrush(ForeColor)
+            pe.Graphics.DrawString(InfoText.ToString(), Font, textBrush, 2, 2)
+        End Using
     End Sub
     Public Property SelectedBorderWidth() As Integer
         Get

@@ -128,6 +128,10 @@ Public Class SelreVanStartTests
         Assert.Equal(1, app.Window.cboxLanguages.SelectedIndex)
         Assert.Equal(40, app.Window.Left)
         Assert.Equal(app.Window.cboxTypeSelection.Text, app.Window.lblTypeBig.Text)
+        Dim sKey As String = "SOFTWARE\" & app.AssemblyInfo.Company & "\" & app.AssemblyInfo.Product
+        ClsRegistry.SetValue(sKey, "Obsolete", 1)
+        ClsRegistry.DeleteValue(sKey, "Obsolete")
+        Assert.Equal(-1, ClsRegistry.GetValue(sKey, "Obsolete", -1))
         app.Window.cboxTypeSelection.SelectedIndex = 0
         app.Window.cboxLanguages.SelectedIndex = 0
         app.Stop()
