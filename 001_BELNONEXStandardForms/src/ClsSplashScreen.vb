@@ -109,12 +109,7 @@ Public Class ClsSplashScreen
   ''' form.
   ''' </summary>
   Public Sub IHide() Implements ISplashScreen.Hide
-    SyncLock FoFlagLock
-      FbHide = True
-      If FbTimerElapsed Then
-        HideForm()
-      End If
-    End SyncLock
+    Hide()
   End Sub
 
 

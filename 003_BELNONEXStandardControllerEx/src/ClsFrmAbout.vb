@@ -1,4 +1,4 @@
-﻿Imports BELNONEX.Standard
+Imports BELNONEX.Standard
 Imports BELNONEX.Standard.Forms
 Imports System.Security.Principal
 Public Class ClsFrmAbout

@@ -89,9 +89,8 @@ Public Class ClsUserSecurity
 
 		' WindowsIdentity reads the account and group information from the token and keeps a
 		' duplicate of it, so the logon's own handle is closed here.
-		Dim lAccountToken As System.IntPtr = liToken
-		Dim lIdentity As New WindowsIdentity(lAccountToken)
-		CloseHandle(lAccountToken)
+		Dim lIdentity As New WindowsIdentity(liToken)
+		CloseHandle(liToken)
 		Return lIdentity
 
 	End Function

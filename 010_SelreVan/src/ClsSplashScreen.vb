@@ -89,12 +89,7 @@ Public Class ClsSplashScreen
 		End If
 	End Sub
 	Public Sub IHide()
-		SyncLock FoFlagLock
-			FbHide = True
-			If FbTimerElapsed Then
-				HideForm()
-			End If
-		End SyncLock
+		Hide()
 	End Sub
 	Public Shared Sub Hide()
 		SyncLock FoFlagLock
