@@ -58,7 +58,7 @@ Public Class ClsStrings
         If iLength > 0 Then
             ReDim arrcData(iLength - 1)
             Array.Copy(AarrcPChar, arrcData, iLength)
-            Return Convert.ToString(New String(arrcData))
+            Return New String(arrcData)
         Else
             Return ""
         End If

@@ -17,9 +17,9 @@ Public Class ClsBELNONEXFileLoadException
     End Sub
 
     Public Sub New(ByVal AsFileName As String)
-        ' Overloads without a message pass the literal text "Could not load file.".
+        ' Overloads without a message pass the default message "Could not load file.".
         Me.New(AsFileName, _
-               "Could not load file.")
+               SDefaultMessage)
     End Sub
 
     Public Sub New(ByVal AsFileName As String, _
@@ -44,7 +44,7 @@ Public Class ClsBELNONEXFileLoadException
                    ByVal ASeverity As ClsBELNONEXException.ESeverity, _
                    ByVal APurpose As ClsBELNONEXException.EPurpose)
         Me.New(AsFileName, _
-               "Could not load file.", _
+               SDefaultMessage, _
                ASeverity, _
                APurpose, Nothing)
     End Sub
@@ -64,7 +64,7 @@ Public Class ClsBELNONEXFileLoadException
                    ByVal APurpose As ClsBELNONEXException.EPurpose, _
                    ByVal AInnerException As Exception)
         Me.New(AsFileName, _
-               "Could not load file.", _
+               SDefaultMessage, _
                ASeverity, _
                APurpose, _
                AInnerException)

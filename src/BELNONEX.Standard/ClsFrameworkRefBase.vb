@@ -79,7 +79,7 @@ Public Class ClsFrameworkRefBase
 	Protected Shared Standard_Xml			As String
 #End Region
 
-#Region "Version Controll SHared functions"
+#Region "Version control shared functions"
 	Protected shared Sub CheckModule(AModule As System.Diagnostics.ProcessModule, AsExpectedVersion As String)
         If (AModule.FileVersionInfo.FileVersion <> AsExpectedVersion) Then
             Throw New ClsBELNONEXFrameworkException(String.Format("The version of standard module ""{0}"" ({1}) is not the expected version ({2}).", _

@@ -32,15 +32,15 @@ Public Class ClsProcessKiller
 	public Shared Sub KillProcess(ByVal ProcessName As String)
 		Dim arrProcesses() As Process = Process.GetProcesses
 		Dim i As Integer
-		Dim bSucces As Boolean
+		Dim bSuccess As Boolean
 		Dim myProcess As Process = Nothing
 		If arrProcesses.Length >= 1 Then
 			For i = 0 To arrProcesses.Length - 1
 				If UCase(GetProcessName(arrProcesses(i))) = _
 					UCase(ProcessName) Then
 					myProcess = arrProcesses(i)
-					bSucces = myProcess.CloseMainWindow()
-					If Not bSucces Then
+					bSuccess = myProcess.CloseMainWindow()
+					If Not bSuccess Then
 						myProcess.Kill()
 					End If
 				End If

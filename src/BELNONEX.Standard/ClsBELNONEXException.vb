@@ -127,9 +127,9 @@ Public Class ClsBELNONEXException
         Else
             sTimeStamp = ClsDates.ClsTimeStamp.HHmmss_ms(TimeStamp)
         End If
-        Return sTimeStamp + Chr(13) + Chr(10) + _
-               MyBase.ToString() + Chr(13) + Chr(10) + _
-               "DETAILS:" + Chr(13) + Chr(10) + _
+        Return sTimeStamp + vbCrLf + _
+               MyBase.ToString() + vbCrLf + _
+               "DETAILS:" + vbCrLf + _
                "Severity='" + Severity.ToString + "'"
     End Function
 

@@ -10,7 +10,7 @@ Public Class ClsSortCollection(Of T)
     Public Sub SortCollection(ByVal col As List(Of T), _
                               ByVal psSortPropertyName As String, _
                               ByVal pbAscending As Boolean)
-        'based on Selection Sort alogrithm
+        'based on Selection Sort algorithm
         Dim i As Integer, j As Integer, min As Integer, bIsLessThan As Boolean
         Dim Obj_On_i As Object, Obj_On_j As Object, Obj_On_min As Object
 
@@ -23,8 +23,7 @@ Public Class ClsSortCollection(Of T)
             min = i
 
             For j = i + 1 To col.Count - 1
-                Obj_On_j = col(j)
-                Obj_On_j = CallByName(Obj_On_j, psSortPropertyName, CallType.Get)
+                Obj_On_j = CallByName(col(j), psSortPropertyName, CallType.Get)
 
                 If pbAscending Then
                     bIsLessThan = Obj_On_j < Obj_On_min
@@ -37,7 +36,6 @@ Public Class ClsSortCollection(Of T)
                     min = j
                 End If
 
-                Obj_On_j = Nothing
             Next
 
             ' Remove and insert shifts items i to min-1 right by one instead of swapping. Together
@@ -46,10 +44,8 @@ Public Class ClsSortCollection(Of T)
                 Obj_On_min = col(min)
                 col.RemoveAt(min)
                 col.Insert(i, Obj_On_min)
-                Obj_On_min = Nothing
             End If
 
-            Obj_On_i = Nothing
         Next
     End Sub
 

@@ -16,30 +16,30 @@ Public Class ClsTreeMerger
     ''' subject nodes keep their order.
     ''' </summary>
     Public Shared Sub Equalize(ByRef ASubjectNodes As TreeNodeCollection, ByVal AImageNodes As TreeNodeCollection)
-        Dim Objectnode, ImageNode, TreeNode As TreeNode
+        Dim SubjectNode, ImageNode, CandidateNode As TreeNode
         Dim bFound As Boolean
         Dim iIndex As Integer
         ' Runs backwards because Remove shrinks the collection. A forward index would skip the
         ' node after each removal.
         For iIndex = ASubjectNodes.Count - 1 To 0 Step -1
-            Objectnode = ASubjectNodes(iIndex)
+            SubjectNode = ASubjectNodes(iIndex)
             ImageNode = Nothing
-            For Each TreeNode In AImageNodes
+            For Each CandidateNode In AImageNodes
                 ' When several image nodes share a text, the last one wins.
-                If Objectnode.Text = TreeNode.Text Then
-                    ImageNode = TreeNode
+                If SubjectNode.Text = CandidateNode.Text Then
+                    ImageNode = CandidateNode
                 End If
             Next
             If IsNothing(ImageNode) Then
-                Objectnode.Remove()
+                SubjectNode.Remove()
             Else
-                Equalize(Objectnode.Nodes, ImageNode.Nodes)
+                Equalize(SubjectNode.Nodes, ImageNode.Nodes)
             End If
         Next
         For Each ImageNode In AImageNodes
             bFound = False
-            For Each Objectnode In ASubjectNodes
-                If ImageNode.Text = Objectnode.Text Then
+            For Each SubjectNode In ASubjectNodes
+                If ImageNode.Text = SubjectNode.Text Then
                     bFound = True
                 End If
             Next
@@ -56,9 +56,9 @@ Public Class ClsTreeMerger
     ''' </summary>
     Public Shared Function MergeNodes(ByVal ALeftNode As TreeNodeCollection, ByVal ARightNode As TreeNodeCollection) As TreeNodeCollection
         Dim Tree As New TreeView
-        Dim TempNode As TreeNode
-        For Each TempNode In ALeftNode
-            Tree.Nodes.Add(Clone(TempNode))
+        Dim LeftNode As TreeNode
+        For Each LeftNode In ALeftNode
+            Tree.Nodes.Add(Clone(LeftNode))
         Next
         NodeMerging(ARightNode, Tree.Nodes)
         Return Tree.Nodes
@@ -69,27 +69,27 @@ Public Class ClsTreeMerger
     ''' right-side nodes whose text is absent from the result.
     ''' </summary>
     Private Shared Sub NodeMerging(ByVal ARightNode As TreeNodeCollection, ByRef AResultNode As TreeNodeCollection)
-        Dim ResultTreeNode, SourceTreeNode, TempResultTreeNode, TempSourceTreeNode As TreeNode
-        For Each SourceTreeNode In AResultNode
-            ResultTreeNode = Nothing
-            For Each TempResultTreeNode In ARightNode
-                If SourceTreeNode.Text = TempResultTreeNode.Text Then
-                    ResultTreeNode = TempResultTreeNode
+        Dim ResultNode, RightNode, MatchingResultNode, MatchingRightNode As TreeNode
+        For Each ResultNode In AResultNode
+            MatchingRightNode = Nothing
+            For Each RightNode In ARightNode
+                If ResultNode.Text = RightNode.Text Then
+                    MatchingRightNode = RightNode
                 End If
             Next
-            If Not IsNothing(ResultTreeNode) Then
-                NodeMerging(ResultTreeNode.Nodes, SourceTreeNode.Nodes)
+            If Not IsNothing(MatchingRightNode) Then
+                NodeMerging(MatchingRightNode.Nodes, ResultNode.Nodes)
             End If
         Next
-        For Each TempSourceTreeNode In ARightNode
-            SourceTreeNode = Nothing
-            For Each ResultTreeNode In AResultNode
-                If TempSourceTreeNode.Text = ResultTreeNode.Text Then
-                    SourceTreeNode = ResultTreeNode
+        For Each RightNode In ARightNode
+            MatchingResultNode = Nothing
+            For Each ResultNode In AResultNode
+                If RightNode.Text = ResultNode.Text Then
+                    MatchingResultNode = ResultNode
                 End If
             Next
-            If IsNothing(SourceTreeNode) AndAlso Not IsNothing(TempSourceTreeNode) Then
-                AResultNode.Add(Clone(TempSourceTreeNode))
+            If IsNothing(MatchingResultNode) AndAlso Not IsNothing(RightNode) Then
+                AResultNode.Add(Clone(RightNode))
             End If
         Next
     End Sub

@@ -96,7 +96,7 @@ Public Class ClsMemoryStatus
         End Get
     End Property
 
-    Public Shared ReadOnly Property AvaliablePhysical() As Long
+    Public Shared ReadOnly Property AvailablePhysical() As Long
         Get
             Return m_ms.dwAvailPhys.ToUInt64
         End Get

@@ -2,17 +2,17 @@ Imports System.Threading
 Public Class ClsPrevInstance
 
 #Region "Attributes"
-    Private Shared mtx As Mutex
+    Private Shared FMutex As Mutex
 #End Region
 
     ''' <summary>
-    ''' CreateNew is False when the named mutex already existed. The Shared field keeps the mutex
+    ''' The mutex is created new only when no the named mutex already existed. The Shared field keeps the mutex
     ''' referenced.
     ''' </summary>
     Public Shared Function FirstInstanceAlreadyStarted(ByVal AsMutexName As String) As Boolean
-        Dim CreateNew As Boolean
-        mtx = New Mutex(False, AsMutexName, CreateNew)
-        If CreateNew Then
+        Dim lbCreatedNew As Boolean
+        FMutex = New Mutex(False, AsMutexName, lbCreatedNew)
+        If lbCreatedNew Then
             Return False
         Else
             Return True

@@ -188,9 +188,9 @@ Public Class ClsProcessInfo
             If AsPath.EndsWith("\") Then
                 ' Weeks start on Monday, and week 1 is the first week with four days in the new
                 ' year. The week number is padded to two digits, so week 5 gives "Week<yy>05".
-                AsPath = AsPath + "Week" + Format(Now, "yy") + Format((Val(Format(DatePart(DateInterval.WeekOfYear, Now, FirstDayOfWeek.Monday, FirstWeekOfYear.FirstFourDays), ""))), "00") + "\"
+                AsPath = AsPath + "Week" + Format(Now, "yy") + Format(DatePart(DateInterval.WeekOfYear, Now, FirstDayOfWeek.Monday, FirstWeekOfYear.FirstFourDays), "00") + "\"
             Else
-                AsPath = AsPath + "\Week" + Format(Now, "yy") + Format((Val(Format(DatePart(DateInterval.WeekOfYear, Now, FirstDayOfWeek.Monday, FirstWeekOfYear.FirstFourDays), ""))), "00") + "\"
+                AsPath = AsPath + "\Week" + Format(Now, "yy") + Format(DatePart(DateInterval.WeekOfYear, Now, FirstDayOfWeek.Monday, FirstWeekOfYear.FirstFourDays), "00") + "\"
             End If
 
             'controle bestaan
