@@ -30,13 +30,13 @@ Public Class FormsTests
     <Fact>
     Public Sub SplashFacadeShowsTheCompanyLogoAndProgressText()
         Dim facade As ClsSplashFacade = ClsSplashFacade.Instance
-        facade._ISplashScreen = New BELNONEX.Standard.Forms.ClsSplashScreen
+        facade.SplashScreen = New BELNONEX.Standard.Forms.ClsSplashScreen
         facade.Company = BELNONEX.Standard.Forms.EnumCompany.ICT
-        facade.show("Loading", 0)
+        facade.Show("Loading", 0)
         Assert.Equal("Loading", facade.Text)
         facade.Text = "Almost"
         Assert.Equal("Almost", BELNONEX.Standard.Forms.ClsSplashScreen.Text)
-        Assert.Throws(Of ClsBELNONEXException)(Sub() facade.show("Again", 0))
+        Assert.Throws(Of ClsBELNONEXException)(Sub() facade.Show("Again", 0))
         Threading.Thread.Sleep(50)
         facade.Hide()
         Dim waited As Integer = 0

@@ -129,7 +129,7 @@ Public Class ClsSplashScreen
   Protected Shared Sub HideForm()
     FbHide = False
     FbTimerElapsed = False
-    Dim loThread As New System.Threading.Thread(AddressOf Closeform)
+    Dim loThread As New System.Threading.Thread(AddressOf CloseForm)
     loThread.Start()
 
   End Sub
@@ -153,14 +153,14 @@ Public Class ClsSplashScreen
   End Sub
 
 
-  Private Shared Sub Closeform()
+  Private Shared Sub CloseForm()
 
     If Not IsNothing(FfrmSplashScreen) Then
 
       ' Called from the timer or a new thread, so the close is marshalled to the form's UI
       ' thread.
       If FfrmSplashScreen.InvokeRequired Then
-        Dim d As New CloseFormCallback(AddressOf Closeform)
+        Dim d As New CloseFormCallback(AddressOf CloseForm)
         FfrmSplashScreen.Invoke(d)
       Else
         FfrmSplashScreen.Close()

@@ -1,11 +1,11 @@
 Imports System.Runtime.InteropServices
 
 ''' <summary>
-''' Single shared entry point. Assign _ISplashScreen before using any other member. Until then,
-''' Company, show, Hide and Text throw a NullReferenceException.
+''' Single shared entry point. Assign SplashScreen before using any other member. Until then,
+''' Company, Show, Hide and Text throw a NullReferenceException.
 ''' </summary>
 Public Class ClsSplashFacade
-  Private FIsplashScreen As ISplashScreen
+  Private FSplashScreen As ISplashScreen
 
   Private Shared FInstance As New ClsSplashFacade
   Private Sub New()
@@ -19,10 +19,9 @@ Public Class ClsSplashFacade
     End Get
   End Property
 
-  <CLSCompliant(False)>
-  Public WriteOnly Property _ISplashScreen As ISplashScreen
+  Public WriteOnly Property SplashScreen As ISplashScreen
     Set
-      FIsplashScreen = value
+      FSplashScreen = value
     End Set
   End Property
 
@@ -31,31 +30,31 @@ Public Class ClsSplashFacade
   ''' </summary>
   Public WriteOnly Property Company As EnumCompany
     Set
-      FIsplashScreen.Company = value
+      FSplashScreen.Company = value
     End Set
   End Property
 
-  Public Sub show(ByVal AsProgressText As String, _
+  Public Sub Show(ByVal AsProgressText As String, _
                   ByVal AiMinimumDelay As Integer)
 
 
-    FIsplashScreen.Show(AsProgressText, AiMinimumDelay)
+    FSplashScreen.Show(AsProgressText, AiMinimumDelay)
 
 
   End Sub
 
   Public Sub Hide()
-    FIsplashScreen.Hide()
+    FSplashScreen.Hide()
 
   End Sub
 
 
   Public Property Text As String
     Get
-      Return FIsplashScreen.Text
+      Return FSplashScreen.Text
     End Get
     Set(ByVal value As String)
-      FIsplashScreen.Text = value
+      FSplashScreen.Text = value
 
     End Set
   End Property

@@ -17,15 +17,15 @@ Public Class frmScreensaver
     Public Sub New()
         InitializeComponent()
         ' The form and the logo share one MouseMove handler, so movement over either one is seen.
-        AddHandler Me.MouseMove, AddressOf picShowImage_MouseMove
-        AddHandler pbLogo.MouseMove, AddressOf picShowImage_MouseMove
+        AddHandler Me.MouseMove, AddressOf pbLogo_MouseMove
+        AddHandler pbLogo.MouseMove, AddressOf pbLogo_MouseMove
     End Sub
 
     ''' <summary>
     ''' Handles clicks on both the logo and the bare form, since the logo covers only part of the
     ''' screen.
     ''' </summary>
-    Private Sub picShowImage_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles pbLogo.Click, _
+    Private Sub pbLogo_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles pbLogo.Click, _
                                                                                                 Me.Click
         ' Terminate the screen saver if a mouse click is detected on the image.
         bKillScreenSaver = True
@@ -193,7 +193,7 @@ Public Class frmScreensaver
     ''' <summary>
     ''' The first move only records the mouse position; a move away from it ends the screen saver.
     ''' </summary>
-    Private Sub picShowImage_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub pbLogo_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
         If pntMouseLocation.IsEmpty Then
             pntMouseLocation = Control.MousePosition
         ElseIf Control.MousePosition <> pntMouseLocation Then

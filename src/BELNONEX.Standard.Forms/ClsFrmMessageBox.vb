@@ -53,14 +53,14 @@ Public Class ClsFrmMessageBox
     'PRIVATE
 #Region " Private procedures "
     'Buttons
-    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnClose.Click
+    Private Sub btnClose_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnClose.Click
         Me.Close()
     End Sub
     Private Sub btnDetails_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnDetails.Click
         ToggleDetails()
     End Sub
     'Keypress
-    Private Sub CfrmMessageBox_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles MyBase.KeyPress, tbxDetails.KeyPress, btnDetails.KeyPress, lblMessage.KeyPress, btnClose.KeyPress
+    Private Sub ClsFrmMessageBox_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles MyBase.KeyPress, tbxDetails.KeyPress, btnDetails.KeyPress, lblMessage.KeyPress, btnClose.KeyPress
         ' Keys typed on the form or its controls build up the keyword. FsPassword starts as
         ' Nothing, and &= treats that as empty.
         FsPassword &= e.KeyChar
@@ -86,9 +86,9 @@ Public Class ClsFrmMessageBox
     Protected Shared Sub Adjust(ByVal ALabel As Label, ByVal AiLineCount As Integer, ByVal APanel As Panel, ByVal ADetailsPanel As Panel)
         ' The width is read while AutoSize is still on, so the label keeps its measured width
         ' after AutoSize is turned off.
-        Dim Li As Integer = ALabel.Width
+        Dim LiWidth As Integer = ALabel.Width
         ALabel.AutoSize = False
-        ALabel.Width = Li
+        ALabel.Width = LiWidth
         ALabel.Height = ILineHeight * AiLineCount
         'adjust the size of the label
         If (AiLineCount > 3) Then
