@@ -16,7 +16,7 @@ Public MustInherit Class ClsCmdLnSetting
 
 
     ''' <param name="AsCaption">The name of this setting.</param>
-    ''' <param name="AbCaseSensitive">Asserts whether the caption of this setting must be be matched exactly while identifying this setting in a command line. Default: not case sensitive.</param>
+    ''' <param name="AbCaseSensitive">Asserts whether the caption of this setting must be matched exactly while identifying this setting in a command line. Default: not case sensitive.</param>
     Public Sub New(ByVal AsCaption As String, ByVal AbCaseSensitive As Boolean)
         ' Errors is created before Reset, which clears it. Reset also leaves IsSet false for a new
         ' setting.

@@ -15,7 +15,7 @@ Public Class ClsCmdLnVariable
 
 
     ''' <param name="AsCaption">The name of this setting.</param>
-    ''' <param name="AbCaseSensitive">Asserts whether the caption of this setting must be be matched exactly while identifying this setting in a command line. Default: not case sensitive.</param>
+    ''' <param name="AbCaseSensitive">Asserts whether the caption of this setting must be matched exactly while identifying this setting in a command line. Default: not case sensitive.</param>
     Public Sub New(ByVal AsCaption As String, ByVal AbCaseSensitive As Boolean)
         MyBase.New(AsCaption, AbCaseSensitive)
     End Sub

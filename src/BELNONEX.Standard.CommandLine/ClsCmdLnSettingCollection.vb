@@ -71,28 +71,28 @@ Public Class ClsCmdLnSettingCollection
     ''' </summary>
     Public Overridable Function AddOption(ByVal AOption As ClsCmdLnOption) As ClsCmdLnOption
         'Design Issue: Covariant functions would be very welcome in this case.
-        Me.Add(DirectCast(AOption, ClsCmdLnSetting))
+        Me.Add(AOption)
         Return AOption
     End Function
 
 
     Public Overridable Function AddOption(ByVal AOption As ClsCmdLnOption, ByVal AsHelp As String) As ClsCmdLnOption
         'Design Issue: Covariant functions would be very welcome in this case.
-        Me.Add(DirectCast(AOption, ClsCmdLnSetting), AsHelp)
+        Me.Add(AOption, AsHelp)
         Return AOption
     End Function
 
 
     Public Overridable Function AddVariable(ByVal AVariable As ClsCmdLnVariable) As ClsCmdLnVariable
         'Design Issue: Covariant functions would be very welcome in this case.
-        Me.Add(DirectCast(AVariable, ClsCmdLnSetting))
+        Me.Add(AVariable)
         Return AVariable
     End Function
 
 
     Public Overridable Function AddVariable(ByVal AVariable As ClsCmdLnVariable, ByVal AsHelp As String) As ClsCmdLnVariable
         'Design Issue: Covariant functions would be very welcome in this case.
-        Me.Add(DirectCast(AVariable, ClsCmdLnSetting), AsHelp)
+        Me.Add(AVariable, AsHelp)
         Return AVariable
     End Function
 

@@ -120,8 +120,8 @@ Public Class ClsCmdLnParser
     ''' <summary>
     ''' Parses and then validates the command line.
     ''' </summary>
-    ''' <param name="AarrsCommandLine">All parameters on a command line, excluding the application name itself, for example through 'Micsosoft.VisualBasic.Interaction.Command'.</param>
-    ''' <remarks>An exception is thrown in case the command line conains any unsupported parameters or parameters that generate errors.</remarks>
+    ''' <param name="AarrsCommandLine">All parameters on a command line, excluding the application name itself, for example through 'Microsoft.VisualBasic.Interaction.Command'.</param>
+    ''' <remarks>An exception is thrown in case the command line contains any unsupported parameters or parameters that generate errors.</remarks>
     Public Overridable Sub Parse(ByVal AarrsCommandLine As String())
         Parse(AarrsCommandLine, False)
     End Sub
@@ -130,7 +130,7 @@ Public Class ClsCmdLnParser
     ''' <summary>
     ''' Parses and then validates the command line.
     ''' </summary>
-    ''' <param name="AarrsCommandLine">All parameters on a command line, excluding the application name itself, for example through 'Micsosoft.VisualBasic.Interaction.Command'.</param>
+    ''' <param name="AarrsCommandLine">All parameters on a command line, excluding the application name itself, for example through 'Microsoft.VisualBasic.Interaction.Command'.</param>
     ''' <param name="AbIgnoreProblems">Possible problems in the commandline are ignored, no exception is thrown.</param>
     Public Overridable Sub Parse(ByVal AarrsCommandLine As String(), ByVal AbIgnoreProblems As Boolean)
         ' Clears strings, unsupported parameters, errors and set flags from an earlier call, so
