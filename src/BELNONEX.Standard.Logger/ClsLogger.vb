@@ -79,9 +79,9 @@ Public Class ClsLogger
         Me.LogsToEnable = LogTypeEnum.AllLog
     End Sub
 
-    Sub New(ByVal VarLogPath As String)
+    Sub New(ByVal AsLogPath As String)
         Me.New()
-        Me.LogPath = VarLogPath
+        Me.LogPath = AsLogPath
     End Sub
 
     Public Overrides Sub Dispose()
@@ -156,7 +156,6 @@ Public Class ClsLogger
     ''' <param name="msgText">Message</param>
     ''' <remarks></remarks>
     Public Sub Write(ByVal LogName As String, ByVal AdTimeStamp As DateTime, ByVal msgText As String)
-        Dim objLogFile As IO.StreamWriter
         Dim objMessageText As New Text.StringBuilder
         Dim sPath As String = LogPath
         Try
@@ -186,25 +185,22 @@ Public Class ClsLogger
                     ' The folder is "Week", the two-digit year, then the two-digit week number,
                     ' with weeks starting Monday and week 1 being the first with four days. Week 7
                     ' of a year ending in 24 gives "Week2407".
-                    sPath = sPath & "Week" & Format(Now, "yy") & Format(Val(Format(DateAndTime.DatePart(DateInterval.WeekOfYear, Now, FirstDayOfWeek.Monday, FirstWeekOfYear.FirstFourDays), "")), "00") & "\"
+                    sPath = sPath & "Week" & Format(Now, "yy") & Format(DatePart(DateInterval.WeekOfYear, Now, FirstDayOfWeek.Monday, FirstWeekOfYear.FirstFourDays), "00") & "\"
                 Else
-                    sPath = sPath & "\Week" & Format(Now, "yy") & Format(Val(Format(DateAndTime.DatePart(DateInterval.WeekOfYear, Now, FirstDayOfWeek.Monday, FirstWeekOfYear.FirstFourDays), "")), "00") & "\"
+                    sPath = sPath & "\Week" & Format(Now, "yy") & Format(DatePart(DateInterval.WeekOfYear, Now, FirstDayOfWeek.Monday, FirstWeekOfYear.FirstFourDays), "00") & "\"
                 End If
 
                 If (Not System.IO.Directory.Exists(sPath)) Then System.IO.Directory.CreateDirectory(sPath)
                 ' Opened in append mode, so repeated writes on the same day add to one file. Month
                 ' and day are not zero-padded, so month 3 day 5 ends in "_3_5.txt".
-                objLogFile = New IO.StreamWriter(sPath & LogName & "_" & Now.Year.ToString & "_" & Now.Month.ToString & "_" & Now.Day.ToString & ".txt", True)
                 ' End Using closes the file also when the write throws.
-                Using objLogFile
+                Using objLogFile As New IO.StreamWriter(sPath & LogName & "_" & Now.Year.ToString & "_" & Now.Month.ToString & "_" & Now.Day.ToString & ".txt", True)
                     objLogFile.WriteLine(objMessageText.ToString)
                 End Using
                 ' The buffer is cleared only after the file write succeeds. If the write throws,
                 ' the text is kept and retried on the next write or flush.
                 objMessageText.Remove(0, objMessageText.Length)
             Catch exc2 As Exception
-            Finally
-                objLogFile = Nothing
             End Try
         End If
     End Sub
@@ -226,7 +222,6 @@ Public Class ClsLogger
     ''' </summary>
     ''' <remarks></remarks>
     Public Sub Flush()
-        Dim objLogFile As IO.StreamWriter
         Dim objMessageText As New Text.StringBuilder
         Dim sKey As String
         Dim sPath As String = Me.LogPath
@@ -239,19 +234,16 @@ Public Class ClsLogger
                 ' The path is reset for each key so week folders do not pile up across iterations.
                 sPath = LogPath
                 If sPath.EndsWith("\") Then
-                    sPath = sPath & "Week" & Format(Now, "yy") & Format(Val(Format(DateAndTime.DatePart(DateInterval.WeekOfYear, Now, FirstDayOfWeek.Monday, FirstWeekOfYear.FirstFourDays), "")), "00") & "\"
+                    sPath = sPath & "Week" & Format(Now, "yy") & Format(DatePart(DateInterval.WeekOfYear, Now, FirstDayOfWeek.Monday, FirstWeekOfYear.FirstFourDays), "00") & "\"
                 Else
-                    sPath = sPath & "\Week" & Format(Now, "yy") & Format(Val(Format(DateAndTime.DatePart(DateInterval.WeekOfYear, Now, FirstDayOfWeek.Monday, FirstWeekOfYear.FirstFourDays), "")), "00") & "\"
+                    sPath = sPath & "\Week" & Format(Now, "yy") & Format(DatePart(DateInterval.WeekOfYear, Now, FirstDayOfWeek.Monday, FirstWeekOfYear.FirstFourDays), "00") & "\"
                 End If
                 If (Not System.IO.Directory.Exists(sPath)) Then System.IO.Directory.CreateDirectory(sPath)
-                objLogFile = New IO.StreamWriter(sPath & sKey & "_" & Now.Year.ToString & "_" & Now.Month.ToString & "_" & Now.Day.ToString & ".txt", True)
-                Using objLogFile
+                Using objLogFile As New IO.StreamWriter(sPath & sKey & "_" & Now.Year.ToString & "_" & Now.Month.ToString & "_" & Now.Day.ToString & ".txt", True)
                     objLogFile.Write(objMessageText.ToString)
                 End Using
                 objMessageText.Remove(0, objMessageText.Length)
             Catch ex As Exception
-            Finally
-                objLogFile = Nothing
             End Try
         Next
     End Sub
