@@ -55,7 +55,7 @@ Public Class ClsUser
 		' The user passes if they belong to any group of the same family that covers AGroup.
 		' AGroup is one of the candidates, because Covers is always true for a group with the same
 		' name.
-		For Each LGroup As ClsGroup In CType(AGroup.Collection, ClsGroupCollection)
+		For Each LGroup As ClsGroup In AGroup.Collection
 			If LGroup.WeightGroup = AGroup.WeightGroup AndAlso _
 			 LGroup.Covers(AGroup) AndAlso _
 			 ClsUserSecurity.IsInGroup(Principal, LGroup) Then

@@ -76,12 +76,12 @@ Public Class ClsUserSecurity
 	<System.Security.Permissions.SecurityPermission(SecurityAction.Demand, ControlPrincipal:=True, UnmanagedCode:=True)> _
 	 Public Shared Function GetWindowsIdentity(ByVal UserName As String, ByVal Domain As String, ByVal Password As String) As WindowsIdentity
 
-		Dim liToken As IntPtr
+		Dim lToken As IntPtr
 		Dim lResult As Boolean
 
 		' A network logon checks the credentials without starting an interactive session. Callers
 		' see any failure only as Nothing, because the Win32 error code is not read.
-		lResult = LogonUser(UserName, Domain, Password, Logon.Network, Provider.UseDefault, liToken)
+		lResult = LogonUser(UserName, Domain, Password, Logon.Network, Provider.UseDefault, lToken)
 
 		If Not lResult Then
 			Return Nothing
@@ -89,8 +89,8 @@ Public Class ClsUserSecurity
 
 		' WindowsIdentity reads the account and group information from the token and keeps a
 		' duplicate of it, so the logon's own handle is closed here.
-		Dim lIdentity As New WindowsIdentity(liToken)
-		CloseHandle(liToken)
+		Dim lIdentity As New WindowsIdentity(lToken)
+		CloseHandle(lToken)
 		Return lIdentity
 
 	End Function
@@ -156,7 +156,7 @@ Public Class ClsUserSecurity
 		' nSize is passed in as the buffer size in characters. If the call fails, the buffer may
 		' hold no null character; IndexOf then returns -1 and Substring throws.
 		Dim liLen As Integer = 50
-		Dim liResult As Integer = GetUserName(lsUserName, liLen)
+		GetUserName(lsUserName, liLen)
 		' The API writes the name followed by a null character. The space padding lies after it
 		' and is cut off here.
 		GetUserName = lsUserName.Substring(0, lsUserName.IndexOf(ControlChars.NullChar))
