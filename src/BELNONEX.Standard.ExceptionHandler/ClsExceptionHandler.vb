@@ -70,7 +70,7 @@ Public Class ClsExceptionHandler
     ''' <param name="AbShow"></param>
     ''' <remarks></remarks>
     Protected Overridable Sub HandleExceptionHandlerException(AException As Exception, AHandledException As ClsBELNONEXException, AbShow As Boolean)
-        Dim s = "The exception handler encountered a problem:" & vbNewLine & vbNewLine &
+        Dim lsDetails As String = "The exception handler encountered a problem:" & vbNewLine & vbNewLine &
                "------------------------" & vbNewLine &
                "Exception being handled:" & vbNewLine &
                "------------------------" & vbNewLine & vbNewLine &
@@ -82,7 +82,7 @@ Public Class ClsExceptionHandler
                AException.ToString()
 
         If AbShow Then
-            ClsFrmMessageBox.Show("A problem occurred while handling this exception: " & AException.Message, s, "Exceptionhandler problem", EasterEggDetails, MessageBoxIcon.Hand)
+            ClsFrmMessageBox.Show("A problem occurred while handling this exception: " & AException.Message, lsDetails, "Exceptionhandler problem", EasterEggDetails, MessageBoxIcon.Hand)
         End If
     End Sub
     ''' <summary>
@@ -117,41 +117,41 @@ Public Class ClsExceptionHandler
     ''' <summary>
     ''' Calls the following methods depending on exception setup parameters (severity and show):
     ''' <ul>
-    ''' <li>GuiReport</li>
-    ''' <li>FileReport</li>
-    ''' <li>Invoke event for 3rd parties</li>
+    ''' <li>Report</li>
+    ''' <li>the logger's Write</li>
+    ''' <li>the CustomException event for 3rd parties</li>
     ''' </ul>
     ''' </summary>
     ''' <param name="ADJAException"></param>
     ''' <returns>False if unable to handle exception</returns>
     ''' <remarks></remarks>
     Protected Overridable Function ProcessException(ADJAException As ClsBELNONEXException) As Boolean
-        Dim s As ClsBELNONEXException.ESeverity = ADJAException.Severity
-        Dim p As ClsBELNONEXException.EPurpose = ADJAException.Purpose
-        Dim b As Boolean = False
+        Dim lSeverity As ClsBELNONEXException.ESeverity = ADJAException.Severity
+        Dim lPurpose As ClsBELNONEXException.EPurpose = ADJAException.Purpose
+        Dim lbHandled As Boolean = False
 
         Try
             'log if defined or debug
-            If (Log And ((LogMinLevel <= s And LogMaxLevel >= s) Or (LogUnknown And s = ClsBELNONEXException.ESeverity.Unknown))) And (p = ClsBELNONEXException.EPurpose.General Or p = ClsBELNONEXException.EPurpose.Log) Then
+            If (Log And ((LogMinLevel <= lSeverity And LogMaxLevel >= lSeverity) Or (LogUnknown And lSeverity = ClsBELNONEXException.ESeverity.Unknown))) And (lPurpose = ClsBELNONEXException.EPurpose.General Or lPurpose = ClsBELNONEXException.EPurpose.Log) Then
                 FLogger.Write(ClsLogger.LogTypeEnum.NORMAL, ADJAException)
-                b = True
+                lbHandled = True
             End If
 
             'show if defined or error and critical
-            If (Show And ((ShowMinLevel <= s And ShowMaxLevel >= s) Or (ShowUnknown And s = ClsBELNONEXException.ESeverity.Unknown))) And (p = ClsBELNONEXException.EPurpose.General Or p = ClsBELNONEXException.EPurpose.Show) Then
+            If (Show And ((ShowMinLevel <= lSeverity And ShowMaxLevel >= lSeverity) Or (ShowUnknown And lSeverity = ClsBELNONEXException.ESeverity.Unknown))) And (lPurpose = ClsBELNONEXException.EPurpose.General Or lPurpose = ClsBELNONEXException.EPurpose.Show) Then
                 Report(ADJAException)
-                b = True
+                lbHandled = True
             End If
 
             'custom if defined
-            If (Custom And ((CustomMinLevel <= s And CustomMaxLevel >= s) Or (CustomUnknown And s = ClsBELNONEXException.ESeverity.Unknown))) And (p = ClsBELNONEXException.EPurpose.General Or p = ClsBELNONEXException.EPurpose.Custom) Then
+            If (Custom And ((CustomMinLevel <= lSeverity And CustomMaxLevel >= lSeverity) Or (CustomUnknown And lSeverity = ClsBELNONEXException.ESeverity.Unknown))) And (lPurpose = ClsBELNONEXException.EPurpose.General Or lPurpose = ClsBELNONEXException.EPurpose.Custom) Then
                 RaiseEvent CustomException(Me, ADJAException)
-                b = True
+                lbHandled = True
             End If
 
             ' False means no channel matched the severity and purpose, so Handle falls back to
             ' HandleEmergency and the exception is still logged.
-            Return b
+            Return lbHandled
         Catch ex As Exception
             'handle exception handler exception
             HandleExceptionHandlerException(ex, ADJAException, Not (Silent Or DeadSilent))
