@@ -209,7 +209,7 @@ Public Class ClsFrmOptions
 
 #Region "Event handlers"
 
-    Protected Overridable Sub CfrmOptions_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Protected Overridable Sub ClsFrmOptions_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' Hides the editor until a node is selected.
         InitEditor(Nothing)
         tvwSettings.BeginUpdate()
@@ -361,7 +361,7 @@ Public Class ClsFrmOptions
     ''' <summary>
     ''' Typing the administrator code in the tree shows the hidden settings too.
     ''' </summary>
-    Protected Overridable Sub CfrmOptions_KeyPress(ByVal sender As Object, ByVal e As KeyPressEventArgs) Handles tvwSettings.KeyPress
+    Protected Overridable Sub tvwSettings_KeyPress(ByVal sender As Object, ByVal e As KeyPressEventArgs) Handles tvwSettings.KeyPress
         FsPassword &= e.KeyChar
         ' FsPassword is only ever kept as a prefix of the code, so the Substring below never asks
         ' for more characters than the code has. A wrong key clears it, and that key is not kept
@@ -379,7 +379,7 @@ Public Class ClsFrmOptions
         End If
     End Sub
 
-    Protected Overridable Sub MenuItem1_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles miExpandAll.Click
+    Protected Overridable Sub miExpandAll_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles miExpandAll.Click
         tvwSettings.ExpandAll()
     End Sub
 

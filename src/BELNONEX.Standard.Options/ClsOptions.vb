@@ -35,7 +35,7 @@ Public Class ClsOptions
     ''' on it a second time. Example: "A.B" then "A.B" throws, while "A" then "A.B" puts B under the
     ''' setting node A.
     ''' </summary>
-    Protected Overridable Function AddOrGetExisitingNode(ANodes As TreeNodeCollection, AsText As String, AbIsGroup As Boolean) As TreeNode
+    Protected Overridable Function AddOrGetExistingNode(ANodes As TreeNodeCollection, AsText As String, AbIsGroup As Boolean) As TreeNode
         Dim lNode As TreeNode
 
         lNode = GetNodeByText(ANodes, AsText)
@@ -60,7 +60,7 @@ Public Class ClsOptions
             While GetNextTag(AsIdentifier, lsTag)
                 ' GetNextTag has already removed the current segment, so AbIsGroup is True while
                 ' more segments remain.
-                lNode = AddOrGetExisitingNode(lNodes, lsTag, AsIdentifier <> "")
+                lNode = AddOrGetExistingNode(lNodes, lsTag, AsIdentifier <> "")
                 lNodes = lNode.Nodes
             End While
             ' Nothing when the identifier has no non-empty segment, for example "...".
@@ -75,9 +75,9 @@ Public Class ClsOptions
     ''' Leading dots are dropped, so "a..b" yields "a" then "b". Returns False once nothing is left.
     ''' </summary>
     Protected Overridable Function GetNextTag(ByRef AsIdentifier As String, ByRef AsTag As String) As Boolean
-        Dim lI As Integer = AsIdentifier.IndexOf(".")
+        Dim liDotIndex As Integer = AsIdentifier.IndexOf(".")
 
-        Select Case lI
+        Select Case liDotIndex
             Case -1
                 If AsIdentifier.Length > 0 Then
                     AsTag = AsIdentifier
@@ -90,8 +90,8 @@ Public Class ClsOptions
                 AsIdentifier = AsIdentifier.TrimStart("."c)
                 Return GetNextTag(AsIdentifier, AsTag)
             Case Is > 0
-                AsTag = AsIdentifier.Substring(0, lI)
-                AsIdentifier = AsIdentifier.Substring(lI + 1)
+                AsTag = AsIdentifier.Substring(0, liDotIndex)
+                AsIdentifier = AsIdentifier.Substring(liDotIndex + 1)
                 Return True
         End Select
     End Function
@@ -115,7 +115,7 @@ Public Class ClsOptions
             ' Not binds tighter than Or, so with AbUserOnly False every setting is added. A key
             ' repeated in the file makes this throw. The Tag holds a snapshot whose Value or Meta
             ' assignment writes back to the file.
-            If lAppSetting.UserEdit Or Not AbUserOnly Then AddSetting(ATree, DirectCast(lAppSetting, ClsSetting).Key).Tag = lAppSetting
+            If lAppSetting.UserEdit Or Not AbUserOnly Then AddSetting(ATree, lAppSetting.Key).Tag = lAppSetting
         Next
     End Sub
 #End Region

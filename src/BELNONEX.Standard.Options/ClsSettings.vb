@@ -15,8 +15,8 @@ Public Class ClsSettings
     Protected Const APPSETTINGS_ELEMENT As String = "configuration//appSettings"
     Protected Const NEWELEMENT As String = "add"
     ''' <summary>
-    ''' These start with //, so even when run from xAS they search the whole document, not only the
-    ''' appSettings node found in the constructor.
+    ''' These start with //, so even when run from xAppSettings they search the whole document, not
+    ''' only the appSettings node found in the constructor.
     ''' </summary>
     Protected Const XPATH_KEY_ADD As String = "//appSettings//add"
     Protected Const XPATH_KEY_ADD_KEY As String = "//appSettings//add[@key='{0}']"
@@ -31,7 +31,7 @@ Public Class ClsSettings
 
 #Region "Fields"
     Protected cfg As New XmlDocument
-    Protected xAS As XmlNode
+    Protected xAppSettings As XmlNode
     Protected mstrFileName As String
     Protected mblnAutoSave As Boolean
     Protected mblnDirty As Boolean
@@ -66,8 +66,8 @@ Public Class ClsSettings
                 "The file name specified could not be loaded. See InnerException for more information", ex)
         End Try
 
-        xAS = cfg.SelectSingleNode(APPSETTINGS_ELEMENT)
-        If xAS Is Nothing Then
+        xAppSettings = cfg.SelectSingleNode(APPSETTINGS_ELEMENT)
+        If xAppSettings Is Nothing Then
             Throw New ClsBELNONEXConfigurationException( _
                 "The file specified contains a valid XML document but is not a configuration file.")
         End If
@@ -105,7 +105,7 @@ Public Class ClsSettings
         ' GetAllItems.
         AddXMLAttribute(lxNewElement, SUserEdit, NewSetting.UserEdit.ToString())
 
-        xAS.AppendChild(lxNewElement)
+        xAppSettings.AppendChild(lxNewElement)
         ' Dirty is set before saving so that it stays True if Save throws.
         mblnDirty = True
         If Me.AutoSave Then Save()
@@ -126,11 +126,10 @@ Public Class ClsSettings
     ''' </summary>
     Public Overridable Function GetItem(ByVal Key As String) As ClsSetting
         Dim lxConfig As XmlNode
-        Dim lsUrl As String = XPATH_KEY_ADD_KEY
         Dim lType As ClsSetting.TType = ClsSetting.TType._String
 
 
-        lxConfig = xAS.SelectSingleNode(String.Format(lsUrl, Key))
+        lxConfig = xAppSettings.SelectSingleNode(String.Format(XPATH_KEY_ADD_KEY, Key))
         If lxConfig Is Nothing Then
             Throw New ClsBELNONEXArgumentOutOfRange("Key", Key, String.Format("The Setting item with key '{0}' could not be found.", Key))
         End If
@@ -178,19 +177,17 @@ Public Class ClsSettings
 
     Public Overridable Function ItemExists(ByVal AsKey As String) As Boolean
         Dim lxConfig As XmlNode
-        Dim lsUrl As String = XPATH_KEY_ADD_KEY
 
 
-        lxConfig = xAS.SelectSingleNode(String.Format(lsUrl, AsKey))
+        lxConfig = xAppSettings.SelectSingleNode(String.Format(XPATH_KEY_ADD_KEY, AsKey))
         Return Not IsNothing(lxConfig)
     End Function
 
     Public Overridable Sub RemoveByKey(ByVal Setting As ClsSetting)
         Dim lxConfig As XmlNode
-        Dim lsUrl As String = XPATH_KEY_ADD_KEY
 
 
-        lxConfig = xAS.SelectSingleNode(String.Format(lsUrl, Setting.Key))
+        lxConfig = xAppSettings.SelectSingleNode(String.Format(XPATH_KEY_ADD_KEY, Setting.Key))
         ' A missing key is ignored. The file is still marked dirty and, with AutoSave, saved.
         If Not IsNothing(lxConfig) Then lxConfig.ParentNode.RemoveChild(lxConfig)
         mblnDirty = True
@@ -210,9 +207,8 @@ Public Class ClsSettings
 
     Public Overridable Sub Update(ByVal NewSetting As ClsSetting)
         Dim lxConfig As XmlNode
-        Dim lsUrl As String = XPATH_KEY_ADD_KEY
 
-        lxConfig = xAS.SelectSingleNode(String.Format(lsUrl, NewSetting.Key))
+        lxConfig = xAppSettings.SelectSingleNode(String.Format(XPATH_KEY_ADD_KEY, NewSetting.Key))
 
         If IsNothing(lxConfig) Then
             Throw New System.ArgumentOutOfRangeException("Key", NewSetting.Key, _
@@ -262,7 +258,7 @@ Public Class ClsSettings
         Dim liX As Integer
         Dim lSetting As ClsSetting
         Dim lattribs As XmlAttributeCollection
-        Dim lblnEnabled As Boolean
+        Dim lblnUserEdit As Boolean
         Dim listrKey As String
         Dim listrValue As String
         Dim lxConfig As XmlNode
@@ -270,7 +266,7 @@ Public Class ClsSettings
         Dim larrSettings() As ClsSetting
         Dim ltType As ClsSetting.TType
 
-        larrConfigNodes = xAS.SelectNodes(XPATH_KEY_ADD)
+        larrConfigNodes = xAppSettings.SelectNodes(XPATH_KEY_ADD)
         ' With no add elements Count is 0, so ReDim to -1 gives an empty array and enumeration
         ' yields nothing.
         ReDim larrSettings(larrConfigNodes.Count - 1)
@@ -293,14 +289,14 @@ Public Class ClsSettings
                 ltType = ClsSetting.TType._String
             End If
             If Not IsNothing(lattribs.GetNamedItem(SUserEdit)) Then
-                lblnEnabled = Boolean.Parse(lattribs.GetNamedItem(SUserEdit).Value)
+                lblnUserEdit = Boolean.Parse(lattribs.GetNamedItem(SUserEdit).Value)
             Else
-                lblnEnabled = True
+                lblnUserEdit = True
             End If
             ' An element without a key attribute gets key "", which the constructor rejects, so
             ' one such element makes the whole enumeration throw. An unknown type, or a userEdit
             ' other than True or False, also throws.
-            lSetting = New ClsSetting(listrKey, listrValue, ltType, lblnEnabled, Me)
+            lSetting = New ClsSetting(listrKey, listrValue, ltType, lblnUserEdit, Me)
             If Not IsNothing(lattribs.GetNamedItem(SHelp)) Then
                 lSetting.FsHelp = lattribs.GetNamedItem(SHelp).Value
             Else
