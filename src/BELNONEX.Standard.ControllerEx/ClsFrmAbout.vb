@@ -29,10 +29,9 @@ Public Class ClsFrmAbout
         End Try
     End Sub
 
-    Private Sub CompanyWebSiteLinkLabel_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles lnkCompanyWebsite.Click
+    Private Sub lnkCompanyWebsite_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles lnkCompanyWebsite.Click
         Try
-            Dim _LinkLabel As System.Windows.Forms.LinkLabel = Nothing
-            _LinkLabel = CType(sender, System.Windows.Forms.LinkLabel)
+            Dim _LinkLabel As System.Windows.Forms.LinkLabel = CType(sender, System.Windows.Forms.LinkLabel)
 
             ' The comparison ignores case. Unknown link text or any error opens the default
             ' website.
@@ -48,7 +47,7 @@ Public Class ClsFrmAbout
         End Try
     End Sub
 
-    Private Sub OkButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnOK.Click
+    Private Sub btnOK_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnOK.Click
         Me.Close()
     End Sub
 
@@ -56,7 +55,7 @@ Public Class ClsFrmAbout
     ''' The panel and the OK button both feed one buffer. Keys typed elsewhere on the form are not
     ''' added to it.
     ''' </summary>
-    Private Sub CfrmOptions_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles pnl.KeyPress, btnOK.KeyPress
+    Private Sub ClsFrmAbout_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles pnl.KeyPress, btnOK.KeyPress
         ' The buffer never grows past the keyword's length. Any other prefix is cleared at once,
         ' so the Substring call below never overruns.
         FsPassword = FsPassword & e.KeyChar
@@ -96,7 +95,6 @@ Public Class ClsFrmAbout
             _FrmAbout.ShowDialog()
         Finally
             _FrmAbout.Dispose()
-            _FrmAbout = Nothing
         End Try
     End Sub
 
