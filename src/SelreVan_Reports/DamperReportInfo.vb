@@ -13,11 +13,10 @@ Public Class ReportDamperDetailInfo
   ''' </summary>
   Public Sub New(ByVal width As Integer, ByVal height As Integer, ByVal valid As Boolean, ByVal zeta As Double, ByVal DHydr As Double, ByVal VentilationSpeed As Double, _
   ByVal DamperSpeed As Double, ByVal flow As Integer, ByVal NettoSection As Double, ByVal BrutoSection As Double, ByVal AcousticPower As Double, ByVal PressureLoss As Double)
-    Me.new(valid, zeta, DHydr, VentilationSpeed, DamperSpeed, flow, NettoSection, BrutoSection, AcousticPower, PressureLoss)
+    Me.New(valid, zeta, DHydr, VentilationSpeed, DamperSpeed, flow, NettoSection, BrutoSection, AcousticPower, PressureLoss)
 
-    ' VB names ignore case, so _Width is the _width field behind Width.
-    _Width = width
-    _Height = height
+    _width = width
+    _height = height
 
   End Sub
 
@@ -26,9 +25,9 @@ Public Class ReportDamperDetailInfo
   ''' </summary>
   Public Sub New(ByVal diameter As Integer, ByVal valid As Boolean, ByVal zeta As Double, ByVal DHydr As Double, ByVal VentilationSpeed As Double, _
   ByVal DamperSpeed As Double, ByVal flow As Integer, ByVal NettoSection As Double, ByVal BrutoSection As Double, ByVal AcousticPower As Double, ByVal PressureLoss As Double)
-    Me.new(valid, zeta, DHydr, VentilationSpeed, DamperSpeed, flow, NettoSection, BrutoSection, AcousticPower, PressureLoss)
+    Me.New(valid, zeta, DHydr, VentilationSpeed, DamperSpeed, flow, NettoSection, BrutoSection, AcousticPower, PressureLoss)
 
-    _Diameter = diameter
+    _diameter = diameter
   End Sub
 
   ''' <summary>

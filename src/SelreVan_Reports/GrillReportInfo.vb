@@ -10,19 +10,19 @@ Public Class ReportGrillDetailInfo
   ''' Diameter stays 0.
   ''' </summary>
   Public Sub New(ByVal width As Integer, ByVal height As Integer, ByVal q2Pa As Double, ByVal q10Pa As Double)
-    Me.new(q2Pa, q10Pa)
+    Me.New(q2Pa, q10Pa)
 
-    _Width = width
-    _Height = height
+    _width = width
+    _height = height
   End Sub
 
   ''' <summary>
   ''' Width and Height stay 0 for this circular row.
   ''' </summary>
   Public Sub New(ByVal diameter As Integer, ByVal q2Pa As Double, ByVal q10Pa As Double)
-    Me.new(q2Pa, q10Pa)
+    Me.New(q2Pa, q10Pa)
 
-    _Diameter = diameter
+    _diameter = diameter
   End Sub
 
   ''' <summary>

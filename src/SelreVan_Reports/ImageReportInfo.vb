@@ -6,16 +6,16 @@ Public Class ReportImageDetailInfo
 #Region " Constructors "
 
   Public Sub New(ByVal width As Integer, ByVal height As Integer, ByVal image As System.Drawing.Image)
-    Me.new(image)
+    Me.New(image)
 
-    _Width = width
-    _Height = height
+    _width = width
+    _height = height
   End Sub
 
   Public Sub New(ByVal diameter As Integer, ByVal image As System.Drawing.Image)
-    Me.new(image)
+    Me.New(image)
 
-    _Diameter = diameter
+    _diameter = diameter
   End Sub
 
   ''' <summary>
