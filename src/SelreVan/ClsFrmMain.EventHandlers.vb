@@ -18,7 +18,7 @@ Partial Public Class ClsFrmMain
     ''' Closing is refused while the controller reports the form as not closable; the user gets a
     ''' warning instead.
     ''' </summary>
-    Private Sub CfrmMain_Closing(sender As Object, e As System.ComponentModel.CancelEventArgs) Handles Me.Closing
+    Private Sub ClsFrmMain_Closing(sender As Object, e As System.ComponentModel.CancelEventArgs) Handles Me.Closing
         If CtrlForm.FormIsClosable Then
             e.Cancel = False
         Else
@@ -219,7 +219,7 @@ Partial Public Class ClsFrmMain
                 selectedDamperSectionBruto = ClsPELMEVAN.CalculateBrutoSectionCircular(Convert.ToSingle(ClsPELMEVAN.SelectedDamper("Diameter")))
                 selectedDamperFlow = ClsPELMEVAN.CalculateFlow(AsVentilationSpeed, CType(selectedDamperSectionBruto, Single))
                 selectedDamperSpeed = ClsPELMEVAN.CalculateSpeed(CType(selectedDamperFlow, Single), Convert.ToSingle(ClsPELMEVAN.SelectedDamper("Section")))
-                selectedDamperNewPressureLoss = ClsPELMEVAN.CalculateNewPresureLossCircular(CType(ClsPELMEVAN.SelectedDamper("Zeta"), Single), CType(AsVentilationSpeed, Single))
+                selectedDamperNewPressureLoss = ClsPELMEVAN.CalculateNewPressureLossCircular(CType(ClsPELMEVAN.SelectedDamper("Zeta"), Single), CType(AsVentilationSpeed, Single))
                 estimatedAcousticPower = ClsPELMEVAN.CalculateNewAcousticPowerCircular(AsVentilationSpeed, CType(ClsPELMEVAN.SelectedDamper("dhydr"), Single), Convert.ToSingle(ClsPELMEVAN.SelectedDamper("AcParA")), Convert.ToSingle(ClsPELMEVAN.SelectedDamper("AcParB")), Convert.ToSingle(ClsPELMEVAN.SelectedDamper("AcParC")))
                 ShowDHydrZetaInfo()
             Case ClsPELMEVAN.FileType.RectangularFireDamper
@@ -227,7 +227,7 @@ Partial Public Class ClsFrmMain
                 selectedDamperSectionBruto = ClsPELMEVAN.CalculateBrutoSectionRectangular(Convert.ToSingle(ClsPELMEVAN.SelectedDamper("Width")), Convert.ToSingle(ClsPELMEVAN.SelectedDamper("Height")))
                 selectedDamperFlow = ClsPELMEVAN.CalculateFlow(AsVentilationSpeed, CType(selectedDamperSectionBruto, Single))
                 selectedDamperSpeed = ClsPELMEVAN.CalculateSpeed(CType(selectedDamperFlow, Single), Convert.ToSingle(ClsPELMEVAN.SelectedDamper("Section")))
-                selectedDamperNewPressureLoss = ClsPELMEVAN.CalculateNewPresureLossRectangular(CType(ClsPELMEVAN.SelectedDamper("Zeta"), Single), CType(AsVentilationSpeed, Single))
+                selectedDamperNewPressureLoss = ClsPELMEVAN.CalculateNewPressureLossRectangular(CType(ClsPELMEVAN.SelectedDamper("Zeta"), Single), CType(AsVentilationSpeed, Single))
                 estimatedAcousticPower = ClsPELMEVAN.CalculateNewAcousticPowerRectangular(AsVentilationSpeed, CType(ClsPELMEVAN.SelectedDamper("dhydr"), Single), Convert.ToSingle(ClsPELMEVAN.SelectedDamper("AcParA")), Convert.ToSingle(ClsPELMEVAN.SelectedDamper("AcParB")), Convert.ToSingle(ClsPELMEVAN.SelectedDamper("AcParC")))
                 ShowDHydrZetaInfo()
             Case ClsPELMEVAN.FileType.CircularFireGrill_

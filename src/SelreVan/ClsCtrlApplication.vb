@@ -83,19 +83,19 @@ Public Class ClsCtrlApplication
             Dim sb As New StringBuilder
             Dim sw As StreamWriter
 
-            sb.Append("A S S E M B L Y   I N F O :" & Chr(13) & Chr(10) & Chr(13) & Chr(10))
-            sb.Append(AssemblyInfo.ToString & Chr(13) & Chr(10) & Chr(13) & Chr(10))
-            sb.Append("F R A M E W O R K   I N F O :" & Chr(13) & Chr(10) & Chr(13) & Chr(10))
-            sb.Append(ClsFrameworkRefBase.ToString & Chr(13) & Chr(10))
+            sb.Append("A S S E M B L Y   I N F O :" & vbCrLf & vbCrLf)
+            sb.Append(AssemblyInfo.ToString & vbCrLf & vbCrLf)
+            sb.Append("F R A M E W O R K   I N F O :" & vbCrLf & vbCrLf)
+            sb.Append(ClsFrameworkRefBase.ToString & vbCrLf)
 
-            sb.Append("E N V I R O N M E N T   I N F O :" & Chr(13) & Chr(10) & Chr(13) & Chr(10))
-            sb.Append("Command Line = " & System.Environment.CommandLine & Chr(13) & Chr(10))
-            sb.Append("Current Directory = " & System.Environment.CurrentDirectory & Chr(13) & Chr(10))
-            sb.Append("NetBIOS Machine Name = " & System.Environment.MachineName & Chr(13) & Chr(10))
-            sb.Append("OS Version = " & System.Environment.OSVersion.Version.ToString & Chr(13) & Chr(10))
-            sb.Append("System Directory = " & System.Environment.SystemDirectory & Chr(13) & Chr(10))
-            sb.Append("Domain Name = " & System.Environment.UserDomainName & Chr(13) & Chr(10))
-            sb.Append("User Name = " & System.Environment.UserName & Chr(13) & Chr(10))
+            sb.Append("E N V I R O N M E N T   I N F O :" & vbCrLf & vbCrLf)
+            sb.Append("Command Line = " & System.Environment.CommandLine & vbCrLf)
+            sb.Append("Current Directory = " & System.Environment.CurrentDirectory & vbCrLf)
+            sb.Append("NetBIOS Machine Name = " & System.Environment.MachineName & vbCrLf)
+            sb.Append("OS Version = " & System.Environment.OSVersion.Version.ToString & vbCrLf)
+            sb.Append("System Directory = " & System.Environment.SystemDirectory & vbCrLf)
+            sb.Append("Domain Name = " & System.Environment.UserDomainName & vbCrLf)
+            sb.Append("User Name = " & System.Environment.UserName & vbCrLf)
             sb.Append("CLR Version = " & System.Environment.Version.ToString)
 
             ' Creates or overwrites info.txt in the startup folder. Any failure is swallowed by
@@ -159,11 +159,11 @@ Public Class ClsCtrlApplication
 
         Dim sb As New StringBuilder
         Try
-            sb.Append("The command line contains errors:" & Chr(13) & Chr(10) & Chr(13) & Chr(10))
+            sb.Append("The command line contains errors:" & vbCrLf & vbCrLf)
             For Each setting As ClsCmdLnSetting In ASettingsWithErrors
-                sb.Append(String.Format("* Problems with parameter ""{0}"":" & Chr(13) & Chr(10), setting.ToString))
+                sb.Append(String.Format("* Problems with parameter ""{0}"":" & vbCrLf, setting.ToString))
                 For Each sError As String In setting.Errors
-                    sb.Append(String.Format("   --> {0}" & Chr(13) & Chr(10), sError))
+                    sb.Append(String.Format("   --> {0}" & vbCrLf, sError))
                 Next
             Next
             ' This always throws, as a fatal error. The Finally runs first, then the exception
@@ -183,9 +183,9 @@ Public Class ClsCtrlApplication
 
         Dim sb As New StringBuilder
         Try
-            sb.Append("Following command line parameters have no function in this application:" & Chr(13) & Chr(10) & Chr(13) & Chr(10))
+            sb.Append("Following command line parameters have no function in this application:" & vbCrLf & vbCrLf)
             For Each sSetting As String In AUnsupportedSettings
-                sb.Append(sSetting & Chr(13) & Chr(10))
+                sb.Append(sSetting & vbCrLf)
             Next
             ' Only a warning: startup continues with the unsupported parameters ignored.
             MessageBox.Show(sb.ToString, "Command line warning", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
@@ -211,8 +211,6 @@ Public Class ClsCtrlApplication
             ClsFrameworkRefBase.CheckVersions()
             MyBase.Initialize()
 
-            Dim sWhat As String = String.Format("Startup of application ""{0}"".", AssemblyInfo.Title)
-            Dim dtWhen As DateTime = Now
             FbSilent = Boolean.Parse(Options.Items("Application.Behaviour.Silent").Value)
 
             'Initialize components
@@ -263,8 +261,6 @@ Public Class ClsCtrlApplication
             ' Any exception is swallowed, such as that of a startup that failed before the
             ' controller existed. MyBase.Deinitialize runs in the Finally even then.
             FctrlMain.Deinitialize()
-            Dim sWhat As String = String.Format("Shutdown of application ""{0}"".", AssemblyInfo.Title)
-            Dim dtWhen As DateTime = Now
 
         Catch ex As System.Exception
             'Nothing, we're busy shutting down.

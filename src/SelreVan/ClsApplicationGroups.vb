@@ -1,4 +1,4 @@
-Public Class ClsApplicationGroups_
+Public Class ClsApplicationGroups
     Inherits BELNONEX.Standard.Security.ClsApplicationGroupsBase
 
 

@@ -18,8 +18,6 @@ Imports System.Windows.Forms
 Partial Public Class ClsFrmMain
     Inherits System.Windows.Forms.Form
 
-    Private f As String
-
 #Region " Results "
 
     ''' <summary>

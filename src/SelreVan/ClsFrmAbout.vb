@@ -36,13 +36,13 @@ Public Class ClsFrmAbout
 
 #Region "Private Methods"
 
-        Private Sub CompanyWebSiteLinkLabel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles lnkCompanyWebsite.Click
+        Private Sub lnkCompanyWebsite_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles lnkCompanyWebsite.Click
             ' The target is fixed here, apart from the label text; changing one does not change
             ' the other.
             System.Diagnostics.Process.Start("http://www.vendor-tools.example/index.php/tools/en/")
         End Sub
 
-        Private Sub OkButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnOK.Click
+        Private Sub btnOK_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnOK.Click
             Me.Close()
         End Sub
 
@@ -51,7 +51,7 @@ Public Class ClsFrmAbout
         End Sub
 
 #Region "functions triggered by events"
-        Private Sub CfrmOptions_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles pnl.KeyPress, btnOK.KeyPress
+        Private Sub ClsFrmAbout_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles pnl.KeyPress, btnOK.KeyPress
         End Sub
 #End Region
 

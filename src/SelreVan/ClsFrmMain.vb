@@ -1,5 +1,3 @@
-Imports SelreVan.ClsConstants
-
 Partial Public Class ClsFrmMain
     Inherits System.Windows.Forms.Form
 

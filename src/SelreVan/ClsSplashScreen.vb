@@ -11,7 +11,7 @@ Public Class ClsSplashScreen
 	''' <summary>Guards the two flags, which Hide, a click and the timer's pool thread read and set.</summary>
 	Protected Shared ReadOnly FoFlagLock As New Object
 	Protected Shared Sub HideForm()
-		Dim LthrThread As New Threading.Thread(New ThreadStart(AddressOf Closeform))
+		Dim LthrThread As New Threading.Thread(New ThreadStart(AddressOf CloseForm))
 		LthrThread.Start()
 	End Sub
 	''' <summary>
@@ -31,13 +31,13 @@ Public Class ClsSplashScreen
 			End If
 		End SyncLock
 	End Sub
-	Private Shared Sub Closeform()
+	Private Shared Sub CloseForm()
 		Try
 			If Not IsNothing(FfrmSplashScreen) Then
 				' Elapsed runs on a thread-pool thread, so the close is sent back to the form's
 				' own thread.
 				If FfrmSplashScreen.InvokeRequired Then
-					Dim LdelInvoker As New CloseFormCallback(AddressOf Closeform)
+					Dim LdelInvoker As New CloseFormCallback(AddressOf CloseForm)
 					FfrmSplashScreen.Invoke(LdelInvoker)
 				Else
 					FfrmSplashScreen.Close()

@@ -43,10 +43,10 @@ Public Class ClsPELMEVAN
 
     Public Shared Property SelectedTypeName As String
         Get
-            Return FsSelectedTYpeName
+            Return FsSelectedTypeName
         End Get
         Set(ByVal value As String)
-            FsSelectedTYpeName = value
+            FsSelectedTypeName = value
         End Set
     End Property
 
@@ -359,13 +359,13 @@ Public Class ClsPELMEVAN
     ''' <summary>
     ''' ζ·0.6·v²; ζ = 1.5 and v = 4 give 14.4. The circular version is identical.
     ''' </summary>
-    Public Shared Function CalculateNewPresureLossRectangular(ByVal afZeta As Single, ByVal afSpeed As Single) As Single
+    Public Shared Function CalculateNewPressureLossRectangular(ByVal afZeta As Single, ByVal afSpeed As Single) As Single
         Dim lfResult As Double
         lfResult = afZeta * 0.6 * (afSpeed ^ 2)
         Return Convert.ToSingle(lfResult)
     End Function
 
-    Public Shared Function CalculateNewPresureLossCircular(ByVal afZeta As Single, ByVal afSpeed As Single) As Single
+    Public Shared Function CalculateNewPressureLossCircular(ByVal afZeta As Single, ByVal afSpeed As Single) As Single
         Dim lfResult As Double
         lfResult = afZeta * 0.6 * (afSpeed ^ 2)
         Return Convert.ToSingle(lfResult)
@@ -490,7 +490,7 @@ Public Class ClsPELMEVAN
     Private Shared FfMinFlow As Single
     Private Shared FsName As String
     Private Shared FiTypeID As Integer
-    Private Shared FsSelectedTYpeName As String
+    Private Shared FsSelectedTypeName As String
     Private Shared FiSelectedHeight As Integer
     Private Shared FiSelectedWidth As Integer
     Private Shared FiSelectedDiameter As Integer
