@@ -13,8 +13,8 @@ Public Class ClsDataHandling
     Private FdsFireDamperCircular As New dsFireDamperCircular 'This dataset holds all the single firedampers with circular profile defined or read from datafiles
     Private FdsFireGrillRectangular As New dsFireGrillRectangular
     Private FdsFireGrillCircular As New dsFireGrillCircular
-    Private fdsFireDamperImageRectangular As New dsFireDamperImageRectangular
-    Private fdsFireDamperImageCircular As New dsFireDamperImageCircular
+    Private FdsFireDamperImageRectangular As New dsFireDamperImageRectangular
+    Private FdsFireDamperImageCircular As New dsFireDamperImageCircular
 
     Private FdsTranslations As New dsTranslations
 
@@ -95,15 +95,14 @@ Public Class ClsDataHandling
                     FdsFireGrillRectangular.ReadXml(AsFileLocation, XmlReadMode.IgnoreSchema)
 
                 Case ClsPELMEVAN.FileType.CircularFireDamperOnlyImage
-                    fdsFireDamperImageCircular.ReadXml(AsFileLocation, XmlReadMode.IgnoreSchema)
+                    FdsFireDamperImageCircular.ReadXml(AsFileLocation, XmlReadMode.IgnoreSchema)
 
                 Case ClsPELMEVAN.FileType.RectangularFireDamperOnlyImage
-                    fdsFireDamperImageRectangular.ReadXml(AsFileLocation, XmlReadMode.IgnoreSchema)
+                    FdsFireDamperImageRectangular.ReadXml(AsFileLocation, XmlReadMode.IgnoreSchema)
 
             End Select
 
         Catch ex As Exception
-            Dim s As String = ex.ToString
             MessageBox.Show("The file " & AsFileLocation & " isn't a valid XML source file for Miterio Select" & ex.Message)
         End Try
     End Sub
@@ -142,13 +141,13 @@ Public Class ClsDataHandling
             FdsFireDamperTypes.FireDamper.AddFireDamperRow(lRow.TypeName, lRow.TypeID, 0.0F, 8.0F, 1)
         Next
 
-        For Each lDsRow As DataRow In SelectDistinct("Type", fdsFireDamperImageRectangular.FireDamperImage, "TypeName").Rows
-            Dim lRow As dsFireDamperImageRectangular.FireDamperImageRow = fdsFireDamperImageRectangular.FireDamperImage.Select(fdsFireDamperImageCircular.FireDamperImage.TypeNameColumn.ColumnName & "='" & lDsRow(0).ToString & "'")(0)
+        For Each lDsRow As DataRow In SelectDistinct("Type", FdsFireDamperImageRectangular.FireDamperImage, "TypeName").Rows
+            Dim lRow As dsFireDamperImageRectangular.FireDamperImageRow = FdsFireDamperImageRectangular.FireDamperImage.Select(FdsFireDamperImageCircular.FireDamperImage.TypeNameColumn.ColumnName & "='" & lDsRow(0).ToString & "'")(0)
             FdsFireDamperTypes.FireDamper.AddFireDamperRow(lRow.TypeName, lRow.TypeID, 0.0F, 8.0F, 1)
         Next
 
-        For Each lDsRow As DataRow In SelectDistinct("Type", fdsFireDamperImageCircular.FireDamperImage, "TypeName").Rows
-            Dim lRow As dsFireDamperImageCircular.FireDamperImageRow = fdsFireDamperImageCircular.FireDamperImage.Select(fdsFireDamperImageCircular.FireDamperImage.TypeNameColumn.ColumnName & "='" & lDsRow(0).ToString & "'")(0)
+        For Each lDsRow As DataRow In SelectDistinct("Type", FdsFireDamperImageCircular.FireDamperImage, "TypeName").Rows
+            Dim lRow As dsFireDamperImageCircular.FireDamperImageRow = FdsFireDamperImageCircular.FireDamperImage.Select(FdsFireDamperImageCircular.FireDamperImage.TypeNameColumn.ColumnName & "='" & lDsRow(0).ToString & "'")(0)
             FdsFireDamperTypes.FireDamper.AddFireDamperRow(lRow.TypeName, lRow.TypeID, 0.0F, 8.0F, 1)
         Next
 
@@ -170,7 +169,7 @@ Public Class ClsDataHandling
         End Try
     End Sub
 
-#Region "fire damper data import/vieuw"
+#Region "fire damper data import/view"
 
     ''' <summary>
     ''' Returns a view over the live table, not a copy. If the filter expression fails to parse, for
@@ -219,9 +218,9 @@ Public Class ClsDataHandling
     End Function
 
     Public Function GetGeneralSettingsRectangularDamperImage(ByVal AsTypeName As String) As DataView
-        Dim lDataView As New DataView(Me.fdsFireDamperImageRectangular.FireDamperImage)
+        Dim lDataView As New DataView(Me.FdsFireDamperImageRectangular.FireDamperImage)
         Try
-            lDataView.RowFilter = Me.fdsFireDamperImageRectangular.FireDamperImage.TypeNameColumn.ColumnName & "='" & AsTypeName & "'"
+            lDataView.RowFilter = Me.FdsFireDamperImageRectangular.FireDamperImage.TypeNameColumn.ColumnName & "='" & AsTypeName & "'"
         Catch ex As Exception
 
         End Try
@@ -229,9 +228,9 @@ Public Class ClsDataHandling
     End Function
 
     Public Function GetGeneralSettingsCircularDamperImage(ByVal AsTypeName As String) As DataView
-        Dim lDataView As New DataView(Me.fdsFireDamperImageCircular.FireDamperImage)
+        Dim lDataView As New DataView(Me.FdsFireDamperImageCircular.FireDamperImage)
         Try
-            lDataView.RowFilter = Me.fdsFireDamperImageCircular.FireDamperImage.TypeNameColumn.ColumnName & "='" & AsTypeName & "'"
+            lDataView.RowFilter = Me.FdsFireDamperImageCircular.FireDamperImage.TypeNameColumn.ColumnName & "='" & AsTypeName & "'"
         Catch ex As Exception
 
         End Try
@@ -266,8 +265,8 @@ Public Class ClsDataHandling
                 Next
             Next
 
-        ElseIf fdsFireDamperImageRectangular.FireDamperImage.Select(fdsFireDamperImageRectangular.FireDamperImage.TypeNameColumn.ColumnName & "='" & AsTypeName & "'").Length > 0 Then
-            For Each lDsRow As DataRow In fdsFireDamperImageRectangular.FireDamperImage.Select(fdsFireDamperImageRectangular.FireDamperImage.TypeNameColumn.ColumnName & "='" & AsTypeName & "'")
+        ElseIf FdsFireDamperImageRectangular.FireDamperImage.Select(FdsFireDamperImageRectangular.FireDamperImage.TypeNameColumn.ColumnName & "='" & AsTypeName & "'").Length > 0 Then
+            For Each lDsRow As DataRow In FdsFireDamperImageRectangular.FireDamperImage.Select(FdsFireDamperImageRectangular.FireDamperImage.TypeNameColumn.ColumnName & "='" & AsTypeName & "'")
                 Dim lRowFireDamperImage As dsFireDamperImageRectangular.FireDamperImageRow = lDsRow
                 For Each lDsrowSize As dsFireDamperImageRectangular.SizeRow In lRowFireDamperImage.GetSizeRows
                     Dim ldatarow As DataRow = lDataTable.NewRow()
@@ -298,7 +297,7 @@ Public Class ClsDataHandling
     ''' Returns distinct widths in ascending order in a one-column table; an unknown type gives an
     ''' empty table.
     ''' </summary>
-    Public Function GetPossibleWidths(ByVal AsTypeName As String) As Datatable
+    Public Function GetPossibleWidths(ByVal AsTypeName As String) As DataTable
         Return SelectDistinct("Size", GetPossibleSizes(AsTypeName), "Width")
     End Function
 
@@ -329,8 +328,8 @@ Public Class ClsDataHandling
                     End If
                 Next
             Next
-        ElseIf fdsFireDamperImageRectangular.FireDamperImage.Select(fdsFireDamperImageRectangular.FireDamperImage.TypeNameColumn.ColumnName & "='" & AsTypeName & "'").Length > 0 Then
-            For Each lDsRow As DataRow In fdsFireDamperImageRectangular.FireDamperImage.Select(fdsFireDamperImageRectangular.FireDamperImage.TypeNameColumn.ColumnName & "='" & AsTypeName & "'")
+        ElseIf FdsFireDamperImageRectangular.FireDamperImage.Select(FdsFireDamperImageRectangular.FireDamperImage.TypeNameColumn.ColumnName & "='" & AsTypeName & "'").Length > 0 Then
+            For Each lDsRow As DataRow In FdsFireDamperImageRectangular.FireDamperImage.Select(FdsFireDamperImageRectangular.FireDamperImage.TypeNameColumn.ColumnName & "='" & AsTypeName & "'")
                 Dim lRowFireDamperImage As dsFireDamperImageRectangular.FireDamperImageRow = lDsRow
                 For Each lDsrowSize As dsFireDamperImageRectangular.SizeRow In lRowFireDamperImage.GetSizeRows
                     If lDsrowSize.Width = AiSelectedWidth Then
@@ -383,8 +382,8 @@ Public Class ClsDataHandling
                     lDataTable.Rows.Add(ldatarow)
                 Next
             Next
-        ElseIf fdsFireDamperImageCircular.FireDamperImage.Select(fdsFireDamperImageCircular.FireDamperImage.TypeNameColumn.ColumnName & "='" & AsTypeName & "'").Length > 0 Then
-            For Each lDsRow As DataRow In fdsFireDamperImageCircular.FireDamperImage.Select(fdsFireDamperImageCircular.FireDamperImage.TypeNameColumn.ColumnName & "='" & AsTypeName & "'")
+        ElseIf FdsFireDamperImageCircular.FireDamperImage.Select(FdsFireDamperImageCircular.FireDamperImage.TypeNameColumn.ColumnName & "='" & AsTypeName & "'").Length > 0 Then
+            For Each lDsRow As DataRow In FdsFireDamperImageCircular.FireDamperImage.Select(FdsFireDamperImageCircular.FireDamperImage.TypeNameColumn.ColumnName & "='" & AsTypeName & "'")
                 Dim lRowFireDamperImage As dsFireDamperImageCircular.FireDamperImageRow = lDsRow
                 For Each lDsrowSize As dsFireDamperImageCircular.SizeRow In lRowFireDamperImage.GetSizeRows
                     Dim ldatarow As DataRow = lDataTable.NewRow()
@@ -1086,7 +1085,7 @@ Public Class ClsDataHandling
         lDataTable.Columns.Add("ImagePathIn", GetType(String))
         lDataTable.Columns.Add("ImagePathOut", GetType(String))
 
-        For Each lDsRow As DataRow In fdsFireDamperImageCircular.FireDamperImage.Select(fdsFireDamperImageCircular.FireDamperImage.TypeNameColumn.ColumnName & "='" & AsTypeName & "'")
+        For Each lDsRow As DataRow In FdsFireDamperImageCircular.FireDamperImage.Select(FdsFireDamperImageCircular.FireDamperImage.TypeNameColumn.ColumnName & "='" & AsTypeName & "'")
             Dim lRowFireDamperImage As dsFireDamperImageCircular.FireDamperImageRow = lDsRow
             For Each lDsrowSize As dsFireDamperImageCircular.SizeRow In lRowFireDamperImage.GetSizeRows
                 Dim ldatarow As DataRow = lDataTable.NewRow()
@@ -1110,7 +1109,7 @@ Public Class ClsDataHandling
         lDataTable.Columns.Add("ImagePathIn", GetType(String))
         lDataTable.Columns.Add("ImagePathOut", GetType(String))
 
-        For Each lDsRow As DataRow In fdsFireDamperImageRectangular.FireDamperImage.Select(fdsFireDamperImageRectangular.FireDamperImage.TypeNameColumn.ColumnName & "='" & AsTypeName & "'")
+        For Each lDsRow As DataRow In FdsFireDamperImageRectangular.FireDamperImage.Select(FdsFireDamperImageRectangular.FireDamperImage.TypeNameColumn.ColumnName & "='" & AsTypeName & "'")
             Dim lRowFireDamperImage As dsFireDamperImageRectangular.FireDamperImageRow = lDsRow
             For Each lDsrowSize As dsFireDamperImageRectangular.SizeRow In lRowFireDamperImage.GetSizeRows
                 Dim ldatarow As DataRow = lDataTable.NewRow()

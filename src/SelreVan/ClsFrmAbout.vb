@@ -68,7 +68,6 @@ Public Class ClsFrmAbout
                 myAbout.ShowDialog()
             Finally
                 myAbout.Dispose()
-                myAbout = Nothing
             End Try
 
         End Sub

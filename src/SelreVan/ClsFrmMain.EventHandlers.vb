@@ -202,12 +202,12 @@ Partial Public Class ClsFrmMain
         lblDetailZetaValue.Visible = False
     End Sub
     ''' <summary>
-    ''' AsVentilationSpeed is the speed over the gross section. Flow comes from that speed and the
+    ''' AfVentilationSpeed is the speed over the gross section. Flow comes from that speed and the
     ''' gross section, and the damper speed comes from that flow over the net "Section". Pressure
     ''' loss and acoustic power take the ventilation speed directly. For grill types all locals stay
     ''' 0, so the labels below show zeros.
     ''' </summary>
-    Private Sub ShowDamperSpecifications(AsVentilationSpeed As Single)
+    Private Sub ShowDamperSpecifications(AfVentilationSpeed As Single)
         Dim estimatedAcousticPower As Double
         Dim selectedDamperSectionBruto As Double
         Dim selectedDamperSpeed As Double
@@ -217,18 +217,18 @@ Partial Public Class ClsFrmMain
             Case ClsPELMEVAN.FileType.CircularFireDamper
                 lblDetailSectionValue.Text = Math.Round(Convert.ToSingle(ClsPELMEVAN.SelectedDamper("Section")), 5).ToString & " m²"
                 selectedDamperSectionBruto = ClsPELMEVAN.CalculateBrutoSectionCircular(Convert.ToSingle(ClsPELMEVAN.SelectedDamper("Diameter")))
-                selectedDamperFlow = ClsPELMEVAN.CalculateFlow(AsVentilationSpeed, CType(selectedDamperSectionBruto, Single))
+                selectedDamperFlow = ClsPELMEVAN.CalculateFlow(AfVentilationSpeed, CType(selectedDamperSectionBruto, Single))
                 selectedDamperSpeed = ClsPELMEVAN.CalculateSpeed(CType(selectedDamperFlow, Single), Convert.ToSingle(ClsPELMEVAN.SelectedDamper("Section")))
-                selectedDamperNewPressureLoss = ClsPELMEVAN.CalculateNewPressureLossCircular(CType(ClsPELMEVAN.SelectedDamper("Zeta"), Single), CType(AsVentilationSpeed, Single))
-                estimatedAcousticPower = ClsPELMEVAN.CalculateNewAcousticPowerCircular(AsVentilationSpeed, CType(ClsPELMEVAN.SelectedDamper("dhydr"), Single), Convert.ToSingle(ClsPELMEVAN.SelectedDamper("AcParA")), Convert.ToSingle(ClsPELMEVAN.SelectedDamper("AcParB")), Convert.ToSingle(ClsPELMEVAN.SelectedDamper("AcParC")))
+                selectedDamperNewPressureLoss = ClsPELMEVAN.CalculateNewPressureLossCircular(CType(ClsPELMEVAN.SelectedDamper("Zeta"), Single), AfVentilationSpeed)
+                estimatedAcousticPower = ClsPELMEVAN.CalculateNewAcousticPowerCircular(AfVentilationSpeed, CType(ClsPELMEVAN.SelectedDamper("dhydr"), Single), Convert.ToSingle(ClsPELMEVAN.SelectedDamper("AcParA")), Convert.ToSingle(ClsPELMEVAN.SelectedDamper("AcParB")), Convert.ToSingle(ClsPELMEVAN.SelectedDamper("AcParC")))
                 ShowDHydrZetaInfo()
             Case ClsPELMEVAN.FileType.RectangularFireDamper
                 lblDetailSectionValue.Text = Math.Round(Convert.ToSingle(ClsPELMEVAN.SelectedDamper("Section")), 5).ToString & " m²"
                 selectedDamperSectionBruto = ClsPELMEVAN.CalculateBrutoSectionRectangular(Convert.ToSingle(ClsPELMEVAN.SelectedDamper("Width")), Convert.ToSingle(ClsPELMEVAN.SelectedDamper("Height")))
-                selectedDamperFlow = ClsPELMEVAN.CalculateFlow(AsVentilationSpeed, CType(selectedDamperSectionBruto, Single))
+                selectedDamperFlow = ClsPELMEVAN.CalculateFlow(AfVentilationSpeed, CType(selectedDamperSectionBruto, Single))
                 selectedDamperSpeed = ClsPELMEVAN.CalculateSpeed(CType(selectedDamperFlow, Single), Convert.ToSingle(ClsPELMEVAN.SelectedDamper("Section")))
-                selectedDamperNewPressureLoss = ClsPELMEVAN.CalculateNewPressureLossRectangular(CType(ClsPELMEVAN.SelectedDamper("Zeta"), Single), CType(AsVentilationSpeed, Single))
-                estimatedAcousticPower = ClsPELMEVAN.CalculateNewAcousticPowerRectangular(AsVentilationSpeed, CType(ClsPELMEVAN.SelectedDamper("dhydr"), Single), Convert.ToSingle(ClsPELMEVAN.SelectedDamper("AcParA")), Convert.ToSingle(ClsPELMEVAN.SelectedDamper("AcParB")), Convert.ToSingle(ClsPELMEVAN.SelectedDamper("AcParC")))
+                selectedDamperNewPressureLoss = ClsPELMEVAN.CalculateNewPressureLossRectangular(CType(ClsPELMEVAN.SelectedDamper("Zeta"), Single), AfVentilationSpeed)
+                estimatedAcousticPower = ClsPELMEVAN.CalculateNewAcousticPowerRectangular(AfVentilationSpeed, CType(ClsPELMEVAN.SelectedDamper("dhydr"), Single), Convert.ToSingle(ClsPELMEVAN.SelectedDamper("AcParA")), Convert.ToSingle(ClsPELMEVAN.SelectedDamper("AcParB")), Convert.ToSingle(ClsPELMEVAN.SelectedDamper("AcParC")))
                 ShowDHydrZetaInfo()
             Case ClsPELMEVAN.FileType.CircularFireGrill_
                 HideDHydrZetaInfo()
@@ -239,7 +239,7 @@ Partial Public Class ClsFrmMain
         ' Rounded to 5 decimals because sections in m² are small, e.g. 0.0314159 becomes 0.03142.
         lblDetailBrutoSectionValue.Text = Math.Round(Convert.ToSingle(selectedDamperSectionBruto), 5).ToString & " m²"
         lblDetailFlowValue.Text = Math.Round(selectedDamperFlow, 0) & " m³/h"
-        lblDetailVentilationSpeedValue.Text = Math.Round(AsVentilationSpeed, 2).ToString & " m/s"
+        lblDetailVentilationSpeedValue.Text = Math.Round(AfVentilationSpeed, 2).ToString & " m/s"
         ' A zero or negative estimate is shown as "0 dB(A)". IIf evaluates both branches, and both
         ' are plain formatting here.
         lblDetailAcousticPowerValue.Text = CType(IIf(estimatedAcousticPower > 0, (Math.Round(estimatedAcousticPower, 2)).ToString & " dB(A)", "0 dB(A)"), String)
@@ -358,12 +358,12 @@ Partial Public Class ClsFrmMain
     Private Sub ShowSelectedLabel(SelectedLabel As SelectionLabel)
         Static OldColor As Color
         Static OldForeColor As Color
-        Static oldLabel As SelectionLabel
+        Static OldLabel As SelectionLabel
         If OldLabel IsNot Nothing Then
-            oldLabel.IsSelected = False
+            OldLabel.IsSelected = False
             OldLabel.BackColor = OldColor
             OldLabel.ForeColor = OldForeColor
-            oldLabel.SelectedBorderWidth = 1
+            OldLabel.SelectedBorderWidth = 1
             OldLabel.Invalidate()
         End If
         ' The label's current colors are saved here before they are changed just below, so they
@@ -378,12 +378,12 @@ Partial Public Class ClsFrmMain
         SelectedLabel.IsSelected = True
         SelectedLabel.Invalidate()
     End Sub
-    Private Sub cboWidth_SelectedIndexChanged(sender As System.Object, e As System.EventArgs) Handles cboxWidth.SelectedIndexChanged, cboxDiameter.SelectedIndexChanged
+    Private Sub cboxWidth_SelectedIndexChanged(sender As System.Object, e As System.EventArgs) Handles cboxWidth.SelectedIndexChanged, cboxDiameter.SelectedIndexChanged
         ' Heights are refreshed only after building is finished, since filling the combos raises
         ' this event.
         If Not ClsPELMEVAN.InterfaceIsBuilding Then
             Me.CtrlForm.UpdateHeights(Convert.ToInt32(Me.cboxWidth.SelectedValue))
-            UpdatecboHeights()
+            UpdateCboxHeights()
         End If
     End Sub
 

@@ -144,7 +144,7 @@ Partial Public Class ClsFrmMain
                 Me.cboxWidth.ValueMember = "Width"
                 Me.cboxWidth.DisplayMember = "Width"
                 ' Heights are rebound every time the widths list is set.
-                UpdatecboHeights()
+                UpdateCboxHeights()
 
                 'Set visibility
                 Me.cboxWidth.Visible = True
@@ -169,7 +169,7 @@ Partial Public Class ClsFrmMain
                 Me.cboxWidth.DataSource = ClsPELMEVAN.Widths
                 Me.cboxWidth.ValueMember = "Width"
                 Me.cboxWidth.DisplayMember = "Width"
-                UpdatecboHeights()
+                UpdateCboxHeights()
                 Me.cboxWidth.Visible = True
                 Me.cboxHeight.Visible = True
                 Me.cboxDiameter.Visible = False
@@ -201,7 +201,7 @@ Partial Public Class ClsFrmMain
                 Me.cboxWidth.DataSource = ClsPELMEVAN.Widths
                 Me.cboxWidth.ValueMember = "Width"
                 Me.cboxWidth.DisplayMember = "Width"
-                UpdatecboHeights()
+                UpdateCboxHeights()
 
                 'Set visibility
                 Me.cboxWidth.Visible = True
@@ -220,7 +220,7 @@ Partial Public Class ClsFrmMain
 
     End Sub
 
-    Sub UpdatecboHeights()
+    Sub UpdateCboxHeights()
         ' Rebinding to ClsPELMEVAN.Heights replaces the list the user chose from, so the height
         ' choice is refreshed as well.
         Me.cboxHeight.DataSource = ClsPELMEVAN.Heights

@@ -60,13 +60,13 @@ Public Class SelectionLabel
     End Property
     Public Property SelectedBorderColor() As Color
         Get
-            Return FiSelectedBorderColor
+            Return FSelectedBorderColor
         End Get
         Set(ByVal value As Color)
-            FiSelectedBorderColor = value
+            FSelectedBorderColor = value
         End Set
     End Property
-    Private FiSelectedBorderColor As Color
+    Private FSelectedBorderColor As Color
     Private mSelected As Boolean
     Dim FiSelectedBorderWidth As Integer
 
