@@ -6,7 +6,7 @@ Public Class ClsPrevInstance
 #End Region
 
     ''' <summary>
-    ''' The mutex is created new only when no the named mutex already existed. The Shared field keeps the mutex
+    ''' lbCreatedNew is False when the named mutex already existed. The Shared field keeps the mutex
     ''' referenced.
     ''' </summary>
     Public Shared Function FirstInstanceAlreadyStarted(ByVal AsMutexName As String) As Boolean
